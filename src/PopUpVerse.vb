@@ -1,0 +1,170 @@
+''' <summary>
+''' Form owning the timers behind the pop-ups: chapters open PMtimer "cad", verses open "vod", and
+''' each is followed by its alert sound.
+''' </summary>
+Public Class PopUpVerse
+#Region "Global"
+    ''' <summary>
+    ''' Fires every second; its tick compares the clock with the configured show times.
+    ''' </summary>
+    Private WithEvents tickTimer As Windows.Forms.Timer
+    Private WithEvents timer2 As Windows.Forms.Timer
+    Private myPM As New PM
+    Private Snd As PMSound
+#End Region
+
+#Region "subs"
+    ''' <summary>
+    ''' Entry point taking the sound settings, which are passed to the form and consulted before
+    ''' every alert.
+    ''' </summary>
+    <STAThread()> _
+    Public Shared Sub Main(sound As PMSound)
+        Application.EnableVisualStyles()
+        Application.Run(New PopUpVerse(sound))
+    End Sub
+
+    Public Sub New(sound As PMSound)
+        ' This call is required by the designer.
+        InitializeComponent()
+        ' Add any initialization after the InitializeComponent() call.
+        timer2 = New Windows.Forms.Timer
+        PopupVerses()
+
+        tickTimer = New Windows.Forms.Timer
+        tickTimer.Interval = 1000
+        tickTimer.Start()
+        Snd = sound
+    End Sub
+    ''' <summary>
+    ''' Sets timer2 from the current settings; the interval is computed only here.
+    ''' </summary>
+    Public Sub PopupVerses()
+
+        If myPM.Config.AutoRunDailyVerses Then
+            ' DailyVerseInterval is taken as minutes and turned into seconds; with 2 and unit
+            ' "Hours", ti becomes 120, then 7200, and the interval 7,200,000 ms.
+            Dim ti As Integer = CInt(myPM.Calendar.DailyVerseInterval * 60)
+            If myPM.Calendar.DailyVerseOption = 2 Then
+                If myPM.Calendar.DailyVerseUnit = "Hours" Then
+                    ti = CInt(ti * 60)
+                End If
+                timer2.Interval = CInt(ti * 1000)
+                timer2.Start()
+            Else
+                ' Other options are served by the per-second tick.
+                timer2.Stop()
+            End If
+        Else
+            timer2.Stop()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Plays the sound file only when sound is on; a playback error shows a message box instead of
+    ''' propagating.
+    ''' </summary>
+    Sub PlaySound(ByVal sndkey As String)
+        If Snd.IsOn = True Then
+            Try
+                My.Computer.Audio.Play(sndkey)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information, "Prayer Machine Sound")
+            End Try
+        End If
+
+    End Sub
+#End Region
+
+
+    ''' <summary>
+    ''' Re-checks AutoRunDailyVerses so turning it off suppresses pop-ups even while the timer is
+    ''' still running.
+    ''' </summary>
+    Private Sub timer2_Tick(sender As Object, e As System.EventArgs) Handles timer2.Tick
+        If myPM.Config.AutoRunDailyVerses Then
+            Dim pop As New PMtimer("vod")
+            pop.Show()
+            PlaySound(Snd.RegKey.VerseAlert.SoundPath)
+
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs every second; chapter and verse schedules are checked independently, so both can pop up
+    ''' on one tick.
+    ''' </summary>
+    Private Sub timer1_Tick(sender As Object, e As System.EventArgs) Handles tickTimer.Tick
+        'dailychapter
+        If myPM.Config.AutoRunCad Then
+
+            Dim dc As pmcalendar = myPM.Calendar
+            Select Case dc.DailyChapterOption
+                Case 0
+                    ' Option 0 is weekly: SelWeekly must equal today's full weekday name as
+                    ' formatted by the system.
+                    If dc.SelWeekly = WeekdayName(Weekday(Today, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System) Then
+                        ' TimeOfDay converted to a string is matched exactly against DCshowtime,
+                        ' so the pop-up fires only on the one tick whose second matches.
+                        Dim t As String = Replace(TimeOfDay, "#", "")
+                        If dc.DCshowtime = t Then
+                            Dim pop As New PMtimer("cad")
+                            pop.Show()
+                            PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
+                        End If
+                    End If
+                Case 1
+                    ' With Sunday as day 1, values 2 to 6 are Monday to Friday.
+                    If Weekday(Today, FirstDayOfWeek.Sunday) > 1 And Weekday(Today, FirstDayOfWeek.Sunday) < 7 Then
+                        Dim t As String = Replace(TimeOfDay, "#", "")
+                        If dc.DCshowtime = t Then
+                            Dim pop As New PMtimer("cad")
+                            pop.Show()
+                            PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
+                        End If
+                    End If
+                Case 2
+
+                    ' Weekend only: 1 is Sunday and 7 is Saturday.
+                    If Weekday(Today, FirstDayOfWeek.Sunday) = 1 Or Weekday(Today, FirstDayOfWeek.Sunday) = 7 Then
+                        Dim t As String = Replace(TimeOfDay, "#", "")
+                        If dc.DCshowtime = t Then
+                            Dim pop As New PMtimer("cad")
+                            pop.Show()
+                            PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
+                        End If
+                    End If
+                Case 3
+                    Dim t As String = Replace(TimeOfDay, "#", "")
+                    If dc.DCshowtime = t Then
+                        Dim pop As New PMtimer("cad")
+                        pop.Show()
+                        PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
+                    End If
+            End Select
+        End If
+
+        'dailyverse
+        If myPM.Config.AutoRunDailyVerses Then
+            Dim dv As pmcalendar = myPM.Calendar
+            Select Case dv.DailyVerseOption
+                Case 0
+                    Dim t As String = Replace(TimeOfDay, "#", "")
+                    If dv.DVshowtime = t Then
+                        Dim pop As New PMtimer("vod")
+                        pop.Show()
+                        PlaySound(Snd.RegKey.VerseAlert.SoundPath)
+
+                    End If
+                Case 1
+                    ' Hourly: shows when a tick lands at minute 0, second 0 of any hour.
+                    If Now.Minute = 0 And Now.Second = 0 Then
+                        Dim pop As New PMtimer("vod")
+                        pop.Show()
+                        PlaySound(Snd.RegKey.VerseAlert.SoundPath)
+                    End If
+            End Select
+        End If
+
+    End Sub
+End Class
