@@ -381,8 +381,9 @@ Partial Public Class PrayerMachine
     ''' Builds a verse from the current selectors. If the selection is incomplete, it warns, closes
     ''' the verse form and returns an empty BibleVerses, whose fields the callers still display.
     ''' Chapter and verse are taken directly as list indices, and the range starts and ends on that
-    ''' one verse. Book is the list index, shifted by 39 in the second-testament lookup, whose list
-    ''' starts at book 40.
+    ''' one verse. Book is the book's number: the list index in the all-books lookup, whose index 0
+    ''' is "All Books", and the index shifted by 1 or 40 in the testament lookups, whose lists start
+    ''' at book 1 or 40 with no such row.
     ''' </summary>
     Function SelectedVerse() As PMDBLib.BibleVerses
         Dim chosenVerse As New PMDBLib.BibleVerses
@@ -393,7 +394,9 @@ Partial Public Class PrayerMachine
             chosenVerse.Verse = CInt(selVerse.SelectedIndex)
             chosenVerse.toVerse = CInt(selVerse.SelectedIndex)
             If LookUp.SelectedIndex = 2 Then
-                chosenVerse.Book = selbook.SelectedIndex + 39
+                chosenVerse.Book = selbook.SelectedIndex + 40
+            ElseIf LookUp.SelectedIndex = 1 Then
+                chosenVerse.Book = selbook.SelectedIndex + 1
             Else
                 chosenVerse.Book = selbook.SelectedIndex
             End If

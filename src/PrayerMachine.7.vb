@@ -78,11 +78,12 @@ Partial Public Class PrayerMachine
         a = 0
         ' A leading number belongs to the book name. In "1 John 3 5" the book becomes "1 John"
         ' and a moves to 1; in "Genesis 2 4" the book is just "Genesis" and a stays 0.
+        ' The labels show the book name in capitals, so it is found regardless of case.
         If (IsNumeric(split(0))) Then
             a = 1
-            selbook.SelectedItem = split(0) & " " & split(a)
+            selbook.SelectedIndex = selbook.FindStringExact(split(0) & " " & split(a))
         Else
-            selbook.SelectedItem = split(a)
+            selbook.SelectedIndex = selbook.FindStringExact(split(a))
         End If
         ' The next two tokens are used directly as combo indexes (chapter 3 gives index 3). A
         ' missing or non-numeric token throws and is reported in a message box instead of
@@ -121,10 +122,11 @@ Partial Public Class PrayerMachine
 
         If InSeriesToolStripMenuItem.Checked Then
             If SelectedFavorite() = True Then
-                ' The series start is the current book and chapter selection, with toVerse
-                ' widened to the number of verses listed for that chapter, i.e. the whole
-                ' chapter.
+                ' The series start is the current book and chapter selection, with the book's
+                ' number and toVerse widened to the number of verses listed for that chapter,
+                ' i.e. the whole chapter.
                 Dim srlfrom As BibleVerses = GetLookup()
+                srlfrom.Book = SelectedVerse().Book
                 srlfrom.toVerse = selVerse.Items.Count
                 ' Saving the start chapter and start date in myPM.Calendar is what
                 ' GetDailyChapter later uses to work out the chapter for any day.
@@ -448,9 +450,9 @@ Partial Public Class PrayerMachine
 
     Private Sub MatchCase_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchCase.CheckedChanged
         If MatchCase.Checked Then
-            myPM.Search.MatchWord = True
+            myPM.Search.MatchCase = True
         Else
-            myPM.Search.MatchWord = False
+            myPM.Search.MatchCase = False
         End If
     End Sub
 
@@ -515,7 +517,7 @@ Partial Public Class PrayerMachine
 
 #End Region
 
-    Private Sub SettingsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem1.Click
+    Private Sub SettingsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem1.Click, OptionsToolStripMenuItem.Click
         OptionsPanel.ShowDialog()
     End Sub
 
@@ -560,7 +562,7 @@ Partial Public Class PrayerMachine
 
 #Region "Menu item - Help"
     Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, _
-                                    ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click, HelpToolStripButton.Click
+                                    ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click, HelpToolStripButton.Click
         ' The Help menu item and the Help toolbar button share this handler.
         pmhelp.Show()
     End Sub

@@ -148,7 +148,7 @@ Public Class pmcalendar
         End Get
         Set(ByVal value As String)
             c_DVshowtime = value
-            pmkey.Calendar.SetValue("Dvshowtime", c_DVshowtime)
+            pmkey.Calendar.SetValue("DVshowtime", c_DVshowtime)
         End Set
     End Property
 

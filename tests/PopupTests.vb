@@ -1,0 +1,62 @@
+Imports PrayerMachine
+
+''' <summary>
+''' Job 12: the pop-up scriptures, their schedule, and what they hand to the main window.
+''' </summary>
+Public Class PopupTests
+    Public Sub TheScheduleShowsAVersePage()
+        Dim calendar = New PM().Calendar
+        calendar.DailyVerseOption = 0
+        calendar.DVshowtime = Replace(CStr(TimeOfDay.AddSeconds(2)), "#", "")
+        Dim schedule As New PopUpVerse(PrayerMachine.PrayerMachine.Sound)
+        Pump(3500)
+        schedule.Dispose()
+        Dim page = Application.OpenForms.OfType(Of PMtimer).Single
+        Assert.StartsWith("PM Daily Scriptures - ", page.Text)
+        Assert.Matches("^Verse \d+ of \d+$", page.lblNavigate.Text)
+        page.Close()
+    End Sub
+
+    Public Sub AVersePageStepsThroughItsChapterAndHandsItOn()
+        Dim page As New PMtimer("vod")
+        page.Show()
+        Dim parts = Split(Replace(page.lblNavigate.Text, "Verse ", ""), " of ")
+        Dim verse = CInt(parts(0))
+        Dim title = Split(Replace(page.Text, "PM Daily Scriptures - ", ""), "v")(0)
+        Dim book = title.Substring(0, title.LastIndexOf(" ")), chapter = title.Substring(title.LastIndexOf(" ") + 1)
+        page.btnNext.PerformClick()
+        page.btnNext.PerformClick()
+        page.btnPrevious.PerformClick()
+        Dim expected = Math.Min(verse + 1, CInt(parts(1)))
+        Assert.Equal("Verse " & expected & " of " & parts(1), page.lblNavigate.Text)
+        Assert.Contains("<br />", page.cadHTML())
+        Assert.StartsWith(CStr(expected) & " - ", page.getText(New PMDBLib.BibleVerses With {.BookName = book, .Chapter = chapter, .Verse = expected}))
+
+        page.ToolStripButton1.PerformClick()
+        Assert.Equal({book, chapter}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
+        Assert.StartsWith(expected & ": ", Window.RichTextBox2.Text)
+        Window.pmbox.PMTextPad.Clear()
+        page.btnPMPad.PerformClick()
+        Assert.EndsWith("(" & book & " " & chapter & " " & expected & ")" & vbLf, Window.pmbox.PMTextPad.Text)
+        page.btnFavorites.PerformClick()
+        Assert.Equal(book & " " & chapter, Window.favbkchp.Text)
+        Window.Button1.PerformClick()
+
+        page.ShowTime.Interval = 200
+        page.ShowTime.Start()
+        Pump(600)
+        Assert.False(page.Visible)
+    End Sub
+
+    Public Sub AChapterPageShowsTheDaysChapter()
+        Dim page As New PMtimer("cad")
+        page.Show()
+        Dim daily = New CalFunc().GetDailyChapter(Today)
+        Assert.Equal("PM Daily Scriptures - " & daily.BookName & " " & daily.Chapter & "v1", page.Text)
+        Assert.Contains("Daily Scripture: - " & daily.BookName & " " & daily.Chapter & " 1", page.cadHTML())
+        Assert.StartsWith("1 - ", page.getText(New PMDBLib.BibleVerses With {.BookName = daily.BookName, .Chapter = daily.Chapter, .Verse = 1}))
+        Raise(page, "PMtimer_MouseHover")
+        Assert.False(page.ShowTime.Enabled)
+        page.Close()
+    End Sub
+End Class
