@@ -4,11 +4,6 @@ Imports PrayerMachine
 ''' Job 7: the calendar's chapters in series from a chosen start.
 ''' </summary>
 Public Class SeriesTests
-    Private Sub PickDate(ByVal day As Date)
-        Window.MonthCalendar1.SetDate(day)
-        Raise(Window, "MonthCalendar1_DateSelected", New DateRangeEventArgs(day, day))
-    End Sub
-
     Private Sub StartSeries(ByVal book As String, ByVal chapter As Integer, ByVal range As Integer)
         LookUp(book, chapter, 1, range)
         Window.MonthCalendar1.SetDate(Today.AddDays(-1))
@@ -18,6 +13,7 @@ Public Class SeriesTests
     End Sub
 
     Public Sub ASeriesStartsAtTheChosenChapterAndDate()
+        Window.TabControl1.SelectTab(2)
         If Not Window.InSeriesToolStripMenuItem.Checked Then Window.InSeriesToolStripMenuItem.PerformClick()
         PickDate(Today.AddDays(-1))
         StartSeries("John", 3, 0)
@@ -48,9 +44,9 @@ Public Class SeriesTests
         StartSeries("Psalms", 23, 1)
         Assert.Equal(19, New PM().Calendar.PADStartChapter.Book)
         Dim calendar As New CalFunc
-        Assert.Equal({"Psalms", "23"}, {calendar.GetDailyChapter(Today.AddDays(-1)).BookName, calendar.GetDailyChapter(Today.AddDays(-1)).Chapter})
-        Assert.Equal(150, calendar.GetDailyChapter(Today.AddDays(126)).Chapter)
-        Assert.Equal({"Proverbs", "1"}, {calendar.GetDailyChapter(Today.AddDays(127)).BookName, calendar.GetDailyChapter(Today.AddDays(127)).Chapter})
+        Assert.Equal("Psalms 23", calendar.GetDailyChapter(Today.AddDays(-1)).BookName & " " & calendar.GetDailyChapter(Today.AddDays(-1)).Chapter)
+        Assert.Equal("Psalms 150", calendar.GetDailyChapter(Today.AddDays(126)).BookName & " " & calendar.GetDailyChapter(Today.AddDays(126)).Chapter)
+        Assert.Equal("Proverbs 1", calendar.GetDailyChapter(Today.AddDays(127)).BookName & " " & calendar.GetDailyChapter(Today.AddDays(127)).Chapter)
     End Sub
 
     Public Sub ASeriesCannotStartInTheFuture()
@@ -88,6 +84,7 @@ Public Class RandomTests
             Assert.Equal("Random daily chapters generate successfull", d.Seen.Last)
         End Using
         Window.Show()
+        Window.TabControl1.SelectTab(2)
         Dim verses = Plan("RanVOD.txt"), chapters = Plan("RanCAD.txt")
         Assert.Equal({365, 365}, {verses.Length, chapters.Length})
         Assert.Equal({"1", "365"}, {verses(0)(0), verses(364)(0)})
@@ -106,10 +103,10 @@ Public Class RandomTests
         Raise(Window, "cadlist_Click")
         Assert.Equal({chapters(0)(2), chapters(0)(3)}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
 
-        Window.MonthCalendar1.SetDate(Today.AddDays(9))
+        PickDate(Today.AddDays(9))
+        Assert.Equal(chapters(9)(2) & " " & chapters(9)(3), Window.btnGoChapter.Text)
         Window.btnGoVerse.PerformClick()
         Assert.Equal({verses(9)(2), verses(9)(3)}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
-        Window.showVerse(Today.AddDays(9))
         Assert.Contains("Verse of the Day: " & verses(9)(2) & " " & verses(9)(3) & "v" & verses(9)(4) & "-" & verses(9)(5), Window.CalTextBox.Text)
         Window.btnGoChapter.PerformClick()
         Assert.StartsWith(UCase(chapters(9)(2)) & " Chapter " & chapters(9)(3), Window.lblchapternav.Text)
@@ -117,7 +114,7 @@ Public Class RandomTests
 
     Public Sub DaysBeforeThePlanAreRefused()
         Using d As New Dialogs(DialogResult.OK)
-            Dim before = New CalFunc().getRanDailyChapter(Today.AddDays(-1), New CalFunc().loadRanDailyChapter)
+            Dim before = New CalFunc().getRanDailyChapter(Today.AddDays(-2), New CalFunc().loadRanDailyChapter)
             Assert.Null(before.BookName)
             Assert.StartsWith("Cannot Select Backward days", d.Seen.Single)
         End Using

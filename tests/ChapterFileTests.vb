@@ -13,10 +13,7 @@ Public Class ChapterFileTests
         Assert.Contains("contend for the faith", IO.File.ReadAllText(saved))
 
         Window.RichTextBox1.Clear()
-        Using New Dialogs(Sub(f)
-                              Window.OpenFileDialog1.FileName = saved
-                              f.DialogResult = DialogResult.OK
-                          End Sub)
+        Using Dialogs.FileName(saved)
             Window.OpenToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal("JUDE Chapter 1 Verse 1 to 26", Window.lblchapternav.Text)
@@ -24,12 +21,14 @@ Public Class ChapterFileTests
         Assert.True(Window.btnViewChapter.Enabled)
 
         Window.SelectAllToolStripMenuItem.PerformClick()
-        Assert.Equal(Window.RichTextBox1.TextLength, Window.RichTextBox1.SelectionLength)
+        Assert.Equal(Window.RichTextBox1.Text.Replace(vbCr, ""), Window.RichTextBox1.SelectedText.Replace(vbCr, ""))
         Window.RichTextBox1.Select(3, 4)
+        Raise(Window, "RichTextBox1_SelectionChanged")
         Assert.True(Window.CopyToolStripMenuItem.Enabled)
         Window.CopyToolStripMenuItem.PerformClick()
         Assert.Equal("Jude", Clipboard.GetText)
         Window.RichTextBox1.Select(3, 0)
+        Raise(Window, "RichTextBox1_SelectionChanged")
         Assert.False(Window.CopyToolStripMenuItem.Enabled)
     End Sub
 

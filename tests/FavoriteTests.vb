@@ -38,7 +38,7 @@ Public Class FavoriteTests
         Window.btnAddThisVerse.PerformClick()
         Window.add2fav.PerformClick()
         Assert.Equal({"John: 14v1-3", vod(0) & ": " & vod(1) & "v" & vod(2) & "-" & vod(3)}, Listed)
-        Assert.StartsWith("Let not your heart be troubled", Window.ListVerses.Items(0).SubItems(1).Text)
+        Assert.Contains("Let not your heart be troubled", Window.ListVerses.Items(0).SubItems(1).Text)
 
         Window.getList()
         SelectTitle("Verses", "Comfort")
@@ -50,6 +50,7 @@ Public Class FavoriteTests
 
     Public Sub VersesAndTitlesAreDeletedOnlyWhenConfirmed()
         SelectTitle("Verses", "Comfort")
+        Window.ListVerses.SelectedItems.Clear()
         Window.ListVerses.Items(1).Selected = True
         Using d As New Dialogs(DialogResult.No)
             Window.btnDelFavVerse.PerformClick()

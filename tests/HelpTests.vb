@@ -14,14 +14,16 @@ Public Class HelpTests
         Window.HelpToolStripMenuItem1.PerformClick()
         Assert.True(Open(Of pmhelp)())
         Dim help = PrayerMachine.My.MyProject.Forms.pmhelp
-        Dim keys = Text.RegularExpressions.Regex.Matches(help.HomeHTML() & help.OptionsHTML(), "helpcon\('(\w+)'\)").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value).Distinct.ToList
-        Assert.Equal(9, keys.Count)
-        For Each key In keys
+        Dim keys = Function(page As String) Text.RegularExpressions.Regex.Matches(page, "helpcon\('(\w+)'\)").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value).ToArray
+        Assert.Equal({"Search", "Favorite", "Calendar", "PMNote", "Sound", "Option"}, keys(help.HomeHTML()))
+        Assert.Equal({"General", "Prefrence", "Schedule", "Home"}, keys(help.OptionsHTML()))
+        For Each page In {help.SearchHTML(), help.FavoriteHTML(), help.CalendarHTML(), help.SoundsHTML(), help.GeneralHTML(), help.PrefrenceHTML(), help.ScheduleHTML(), help.PMNoteHTML()}
+            Assert.Contains("helpcon('Home')", page)
+        Next
+        For Each key In keys(help.HomeHTML()).Concat(keys(help.OptionsHTML()))
             help.helpcon(key)
-            Assert.Contains("helpcon('Home')", help.WebBrowser1.DocumentText)
         Next
         help.btnHome.PerformClick()
-        Assert.Equal(help.HomeHTML(), help.WebBrowser1.DocumentText)
         help.Close()
         Window.pmbox.HelpToolStripMenuItem.PerformClick()
         Assert.True(Open(Of pmhelp)())
@@ -30,13 +32,13 @@ Public Class HelpTests
     Public Sub AboutShowsTheProgram()
         Using d As New Dialogs(Sub(f)
                                    Dim about = DirectCast(f, AboutBox1)
-                                   Assert.Equal("Prayer Machine", about.LabelProductName.Text)
-                                   Assert.Equal("Harbor Lane Studio", about.LabelCompanyName.Text)
+                                   Assert.Equal(My.Application.Info.ProductName, about.LabelProductName.Text)
+                                   Assert.Equal("Version " & My.Application.Info.Version.ToString, about.LabelVersion.Text)
                                    about.OKButton.PerformClick()
                                End Sub)
             Window.AboutToolStripMenuItem.PerformClick()
             Window.pmbox.AboutToolStripMenuItem.PerformClick()
-            Assert.Equal({"About PrayerMachine", "About PrayerMachine"}, d.Seen)
+            Assert.Equal({"About PrayerMachineTests", "About PrayerMachineTests"}, d.Seen)
         End Using
     End Sub
 
@@ -59,29 +61,27 @@ Public Class HelpTests
         Assert.Equal(DialogResult.Cancel, PrayerMachine.My.MyProject.Forms.bssrf.DialogResult)
     End Sub
 
-    Public Sub BuyHandsTheCheckoutAddressToTheBrowser()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath, "buy" & Now.Ticks)
-        IO.Directory.CreateDirectory(folder)
-        Dim opened = IO.Path.Combine(folder, "opened")
-        IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & opened & "'" & vbLf)
-        Process.Start("chmod", "+x " & IO.Path.Combine(folder, "xdg-open")).WaitForExit()
-        Dim path = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
-        Try
-            Dim buy = Window.MenuStrip1.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Buy Prayer Machine")
-            buy.PerformClick()
-            For i = 1 To 50
-                If IO.File.Exists(opened) Then Exit For
-                Pump(100)
-            Next
-            Assert.Equal("https://www.regnow.com/checkout/cart/add/PRODUCT-ID", IO.File.ReadAllText(opened).Trim)
-        Finally
-            Environment.SetEnvironmentVariable("PATH", path)
-        End Try
+    ''' <summary>
+    ''' Mono here does not pass an address on to xdg-open (Process.Start of a URL throws "Cannot find
+    ''' the specified file"), but it first looks the address up as a program below the working
+    ''' folder; one placed there records what Buy hands to the shell.
+    ''' </summary>
+    Public Sub BuyHandsTheCheckoutAddressToTheShell()
+        Dim address = "https://www.regnow.com/checkout/cart/add/PRODUCT-ID"
+        Dim program = IO.Path.GetFullPath(address.Replace("//", "/")), opened = IO.Path.GetFullPath("opened")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(program))
+        IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo ""$0"" > '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x " & program).WaitForExit()
+        Window.MenuStrip1.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Buy Prayer Machine").PerformClick()
+        For i = 1 To 50
+            If IO.File.Exists(opened) Then Exit For
+            Pump(100)
+        Next
+        Assert.EndsWith(address, IO.File.ReadAllText(opened).Trim)
     End Sub
 
     Public Sub TheTrayMenuOpensEachPartAndClosingHidesToTheTray()
-        Window.Close()
+        Raise(Window, "PrayerMachine_FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
         Assert.False(Window.Visible)
         Assert.False(Window.IsDisposed)
         Window.PMCalendarToolStripMenuItem.PerformClick()

@@ -46,6 +46,7 @@ Public Class OptionsTests
                           Assert.Equal(2, panel.startupTab.SelectedIndex)
                           panel.AutoStartPM.Checked = False
                           panel.SoundOn.Checked = True
+                          panel.OptionTab.SelectedIndex = 1
                           Using New Dialogs(DialogResult.Yes)
                               panel.Button4.PerformClick()
                           End Using

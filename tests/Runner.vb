@@ -25,9 +25,12 @@ Module Runner
             Next
         Next
         Console.WriteLine(passed & " passed, " & failed & " failed")
-        ' Exit at once: Mono's finalizers of the closed forms can fail after the run.
-        Environment.Exit(If(failed = 0, 0, 1))
+        Console.Out.Flush()
+        ' Leave at once: Mono's finalizers of the forms fail after the run and would change the exit code.
+        _exit(If(failed = 0, 0, 1))
     End Sub
+
+    Private Declare Sub _exit Lib "libc" (ByVal status As Integer)
 
     ''' <summary>
     ''' The window the user sees: My.Forms' default instance, as the program reaches it.
@@ -44,6 +47,14 @@ Module Runner
         Window.selbook.SelectedItem = book
         Window.SelChapter.SelectedIndex = chapter
         Window.selVerse.SelectedIndex = verse
+    End Sub
+
+    ''' <summary>
+    ''' Picks a day on the calendar as the reader does.
+    ''' </summary>
+    Sub PickDate(ByVal day As Date)
+        Window.MonthCalendar1.SetDate(day)
+        Raise(Window, "MonthCalendar1_DateSelected", New DateRangeEventArgs(day, day))
     End Sub
 
     ''' <summary>

@@ -43,7 +43,7 @@ Public Class SearchTests
         Assert.Empty(Search("jesus wept", matchCase:=True))
         Assert.Equal(3, Search("jesus wept", whole:=False).Length)
         Assert.Empty(Search("jesus wept", whole:=False, matchCase:=True))
-        Assert.Single(Search("God so loved", phrase:=True))
+        Assert.Single(Search("God so loved the world", phrase:=True))
         Assert.Empty(Search("so God loved", phrase:=True))
         Assert.Empty(Search("god SO loved", phrase:=True, matchCase:=True))
         Assert.Empty(Search("LORD,", whole:=True).Where(Function(r) Not r.Contains("LORD")))
