@@ -41,9 +41,8 @@ Public Class CalFunc
             For bc = cnt To hbtable(0, i)
                 day += 1
                 Dim bnc As String = hbtable(1, i) & " - " & bc
-                ' Each entry's date is StartDate plus day, so Day #1 is shown one day after
-                ' StartDate.
-                Dim listitem = String.Format("Day #{0} = {1} : {2}", day, FormatDateTime(DateAdd(DateInterval.Day, day, cad.StartDate), DateFormat.ShortDate), bnc)
+                ' Day #1 is StartDate itself, the day GetDailyChapter gives that chapter for.
+                Dim listitem = String.Format("Day #{0} = {1} : {2}", day, FormatDateTime(DateAdd(DateInterval.Day, day - 1, cad.StartDate), DateFormat.ShortDate), bnc)
                 PrayerMachine.cadlist.Items.Add(listitem)
                 ' The listing stops at the requested day and returns that entry's text.
                 If day = calday Then Return listitem
@@ -175,7 +174,7 @@ Public Class CalFunc
         ' is listed.
         For day = 1 To UBound(rdc, 2)
             Dim bcv As String = rdc(1, day) & " - " & rdc(2, day) & " - " & rdc(3, day)
-            Dim listitem = String.Format("Day #{0} = {1} : {2}", day, FormatDateTime(DateAdd(DateInterval.Day, day, cad.StartDate), DateFormat.ShortDate), bcv)
+            Dim listitem = String.Format("Day #{0} = {1} : {2}", day, FormatDateTime(DateAdd(DateInterval.Day, day - 1, cad.StartDate), DateFormat.ShortDate), bcv)
             PrayerMachine.cadlist.Items.Add(listitem)
             If randay = day Then Exit Sub
         Next

@@ -71,22 +71,22 @@ Partial Class FindReplace
         'Label3
         '
         Me.Label3.Name = "Label3"
-        Me.Label3.Location = New System.Drawing.Point(120, 72)
-        Me.Label3.Size = New System.Drawing.Size(60, 17)
+        Me.Label3.Location = New System.Drawing.Point(115, 72)
+        Me.Label3.Size = New System.Drawing.Size(55, 17)
         Me.Label3.Text = "Direction:"
         '
         'RadioButtonUp
         '
         Me.RadioButtonUp.Name = "RadioButtonUp"
-        Me.RadioButtonUp.Location = New System.Drawing.Point(180, 70)
-        Me.RadioButtonUp.Size = New System.Drawing.Size(45, 20)
+        Me.RadioButtonUp.Location = New System.Drawing.Point(172, 70)
+        Me.RadioButtonUp.Size = New System.Drawing.Size(42, 20)
         Me.RadioButtonUp.Text = "Up"
         '
         'RadioButtonDown
         '
         Me.RadioButtonDown.Name = "RadioButtonDown"
-        Me.RadioButtonDown.Location = New System.Drawing.Point(230, 70)
-        Me.RadioButtonDown.Size = New System.Drawing.Size(60, 20)
+        Me.RadioButtonDown.Location = New System.Drawing.Point(215, 70)
+        Me.RadioButtonDown.Size = New System.Drawing.Size(45, 20)
         Me.RadioButtonDown.Text = "Down"
         Me.RadioButtonDown.Checked = True
         '

@@ -30,7 +30,7 @@ Public Class SeriesTests
         Window.btnDailyChapter.PerformClick()
         Assert.True(Window.cadlist.Visible)
         Assert.Equal(3, Window.cadlist.Items.Count)
-        Assert.EndsWith(": John - 3", CStr(Window.cadlist.Items(1)))
+        Assert.Equal("Day #1 = " & FormatDateTime(Today.AddDays(-1), DateFormat.ShortDate) & " : John - 3", Window.cadlist.Items(1))
         Assert.StartsWith("Day #2 = ", CStr(Window.cadlist.Items(2)))
         Window.cadlist.SelectedIndex = 2
         Raise(Window, "cadlist_Click")
@@ -92,7 +92,7 @@ Public Class RandomTests
 
         Window.btnDailyVerses.PerformClick()
         Assert.Equal(2, Window.cadlist.Items.Count)
-        Assert.EndsWith(": " & verses(0)(2) & " - " & verses(0)(3) & " - " & verses(0)(4), CStr(Window.cadlist.Items(1)))
+        Assert.Equal("Day #1 = " & FormatDateTime(Today, DateFormat.ShortDate) & " : " & verses(0)(2) & " - " & verses(0)(3) & " - " & verses(0)(4), Window.cadlist.Items(1))
         Window.cadlist.SelectedIndex = 1
         Raise(Window, "cadlist_Click")
         Assert.Equal({verses(0)(2), verses(0)(3)}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
