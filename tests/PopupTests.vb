@@ -9,7 +9,10 @@ Public Class PopupTests
         calendar.DailyVerseOption = 0
         calendar.DVshowtime = Replace(CStr(TimeOfDay.AddSeconds(2)), "#", "")
         Dim schedule As New PopUpVerse(PrayerMachine.PrayerMachine.Sound)
-        Pump(3500)
+        For i = 1 To 50
+            If Application.OpenForms.OfType(Of PMtimer).Any Then Exit For
+            Pump(100)
+        Next
         schedule.Dispose()
         Dim page = Application.OpenForms.OfType(Of PMtimer).Single
         Assert.StartsWith("PM Daily Scriptures - ", page.Text)
