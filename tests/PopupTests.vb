@@ -30,7 +30,7 @@ Public Class PopupTests
         page.btnNext.PerformClick()
         page.btnNext.PerformClick()
         page.btnPrevious.PerformClick()
-        Dim expected = Math.Min(verse + 1, CInt(parts(1)))
+        Dim expected = Math.Max(Math.Min(verse + 2, CInt(parts(1))) - 1, 1)
         Assert.Equal("Verse " & expected & " of " & parts(1), page.lblNavigate.Text)
         Assert.Contains("<br />", page.cadHTML())
         Assert.StartsWith(CStr(expected) & " - ", page.getText(New PMDBLib.BibleVerses With {.BookName = book, .Chapter = chapter, .Verse = expected}))
