@@ -211,7 +211,7 @@ Public Class CalFunc
 
         Try
             ' Set up for the Daily Verse 
-            PrayerMachine.btnGoVerse.Text = rdc(1, randay) & " " & rdc(2, randay) & "v" & rdc(3, randay) & "-" & rdc(3, randay)
+            PrayerMachine.btnGoVerse.Text = rdc(1, randay) & " " & rdc(2, randay) & "v" & rdc(3, randay) & "-" & rdc(4, randay)
             With rs
                 .Book = rdc(0, randay)
                 .BookName = rdc(1, randay)

@@ -4,7 +4,7 @@ Partial Public Class PrayerMachine
     ''' <summary>
     ''' The close button does not end the program. A user close is cancelled, the window is hidden,
     ''' and a balloon tip points to the tray icon. Any other close reason plays the exit sound and
-    ''' ends the application.
+    ''' ends the application, unless the close already comes from Application.Exit.
     ''' </summary>
     Private Sub PrayerMachine_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing Then
@@ -14,7 +14,7 @@ Partial Public Class PrayerMachine
             NotifyIcon1.ShowBalloonTip(5)
         Else
             PlaySound(Sound.RegKey.ExitPM.SoundPath)
-            Application.Exit()
+            If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
         End If
 
 
@@ -52,8 +52,9 @@ Partial Public Class PrayerMachine
                     If bssrf.DialogResult = Windows.Forms.DialogResult.Cancel Then
                         GoBuy()
                         Application.Exit()
+                    Else
+                        Application.Restart()
                     End If
-                    Application.Restart()
                 Else
                     GoBuy()
                     Application.Exit()
@@ -248,7 +249,7 @@ Partial Public Class PrayerMachine
             End If
             ' Both passes use the book number as a rough progress source. For book 66, the first
             ' pass sets 49 and the second sets 99.
-            pmProgressBar1.Value = (r(0) / 133) * 100
+            If pmProgressBar1.Value <> CInt((r(0) / 133) * 100) Then pmProgressBar1.Value = (r(0) / 133) * 100
         Next
 
 
@@ -261,7 +262,7 @@ Partial Public Class PrayerMachine
                     vrs = vrs + 1
                 End If
             End If
-            pmProgressBar1.Value = ((r(0) + 66) / 133) * 100
+            If pmProgressBar1.Value <> CInt(((r(0) + 66) / 133) * 100) Then pmProgressBar1.Value = ((r(0) + 66) / 133) * 100
         Next
 
 

@@ -220,7 +220,7 @@ Partial Public Class PrayerMachine
                         SearchCount = SearchCount + SearchEngine(row)
                         ' Progress comes from the row's book number, so book 33 gives 50 and book
                         ' 66 gives 100.
-                        pmProgressBar1.Value = (row.Item(0) / 66) * 100
+                        If pmProgressBar1.Value <> CInt((row.Item(0) / 66) * 100) Then pmProgressBar1.Value = (row.Item(0) / 66) * 100
                     Next
                     StatusLabel.Text = "Finish Searching " & SearchCat.SelectedItem & ". Found " & SearchCount & " verses."
                 Case "Old Testament"
@@ -238,7 +238,7 @@ Partial Public Class PrayerMachine
                             End If
                         End If
 
-                        pmProgressBar1.Value = (row.Item(0) / 66) * 100
+                        If pmProgressBar1.Value <> CInt((row.Item(0) / 66) * 100) Then pmProgressBar1.Value = (row.Item(0) / 66) * 100
                     Next
                     StatusLabel.Text = "Finish Searching " & SearchCat.SelectedItem & ", " & ChapterList.SelectedItem & ". Found " & SearchCount & " verses."
                 Case "New Testament"
@@ -251,7 +251,7 @@ Partial Public Class PrayerMachine
                                 SearchCount = SearchCount + SearchEngine(row)
                             End If
                         End If
-                        pmProgressBar1.Value = (row.Item(0) / 66) * 100
+                        If pmProgressBar1.Value <> CInt((row.Item(0) / 66) * 100) Then pmProgressBar1.Value = (row.Item(0) / 66) * 100
                     Next
                     StatusLabel.Text = "Finish Searching " & SearchCat.SelectedItem & ", " & ChapterList.SelectedItem & ". Found " & SearchCount & " verses."
                 Case "Search Book"
@@ -261,7 +261,7 @@ Partial Public Class PrayerMachine
                         If ChapterList.SelectedIndex = CInt(row.Item(0)) Then
                             SearchCount = SearchCount + SearchEngine(row)
                         End If
-                        pmProgressBar1.Value = (row.Item(0) / 66) * 100
+                        If pmProgressBar1.Value <> CInt((row.Item(0) / 66) * 100) Then pmProgressBar1.Value = (row.Item(0) / 66) * 100
                     Next
                     StatusLabel.Text = "Finish Searching " & SearchCat.SelectedItem & ", " & ChapterList.SelectedItem & ". Found " & SearchCount & " verses."
             End Select

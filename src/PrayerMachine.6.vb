@@ -527,6 +527,7 @@ Partial Public Class PrayerMachine
             bkchp = Split(lvi.Text, ": ")
             verses = Split(Split(bkchp(1), "v")(1), "-")
             Try
+                LookUp.SelectedIndex = 0
                 selbook.SelectedItem = bkchp(0)
                 SelChapter.SelectedIndex = CInt(Split(bkchp(1), "v")(0))
                 selVerse.SelectedIndex = CInt(verses(0))
@@ -534,7 +535,7 @@ Partial Public Class PrayerMachine
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
-            StatusLabel.Text = "Viewing: " & bkchp(0) & " " & verses(0) & " v" & verses(1)
+            StatusLabel.Text = "Viewing: " & bkchp(0) & " " & Split(bkchp(1), "v")(0) & " v" & verses(0)
         End If
     End Sub
 

@@ -105,6 +105,7 @@ Public Class RandomTests
 
         PickDate(Today.AddDays(9))
         Assert.Equal(chapters(9)(2) & " " & chapters(9)(3), Window.btnGoChapter.Text)
+        Assert.Equal(verses(9)(2) & " " & verses(9)(3) & "v" & verses(9)(4) & "-" & verses(9)(5), Window.btnGoVerse.Text)
         Window.btnGoVerse.PerformClick()
         Assert.Equal({verses(9)(2), verses(9)(3)}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
         Assert.Contains("Verse of the Day: " & verses(9)(2) & " " & verses(9)(3) & "v" & verses(9)(4) & "-" & verses(9)(5), Window.CalTextBox.Text)

@@ -43,8 +43,13 @@ Public Class FavoriteTests
         Window.getList()
         SelectTitle("Verses", "Comfort")
         Assert.Equal(2, Listed.Length)
-        Window.ListVerses.Items(0).Selected = True
+        Window.LookUp.SelectedIndex = 1
+        Using d As New Dialogs(DialogResult.OK)
+            Window.ListVerses.Items(0).Selected = True
+            Assert.Empty(d.Seen)
+        End Using
         Assert.Equal({"John", "14"}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
+        Assert.Equal("Viewing: John 14 v1", Window.StatusLabel.Text)
         Assert.StartsWith("1: Let not your heart", Window.RichTextBox2.Text)
     End Sub
 

@@ -62,22 +62,20 @@ Public Class HelpTests
     End Sub
 
     ''' <summary>
-    ''' Mono here does not pass an address on to xdg-open (Process.Start of a URL throws "Cannot find
-    ''' the specified file"), but it first looks the address up as a program below the working
-    ''' folder; one placed there records what Buy hands to the shell.
+    ''' A logging xdg-open first on the PATH records the address Buy hands on.
     ''' </summary>
-    Public Sub BuyHandsTheCheckoutAddressToTheShell()
-        Dim address = "https://www.regnow.com/checkout/cart/add/PRODUCT-ID"
-        Dim program = IO.Path.GetFullPath(address.Replace("//", "/")), opened = IO.Path.GetFullPath("opened")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(program))
-        IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo ""$0"" > '" & opened & "'" & vbLf)
-        Process.Start("chmod", "+x " & program).WaitForExit()
+    Public Sub BuyHandsTheCheckoutAddressToTheBrowser()
+        Dim folder = IO.Path.GetFullPath("browser"), opened = IO.Path.GetFullPath("opened")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(folder & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > '" & opened & "'" & vbLf)
+        System.Diagnostics.Process.Start("chmod", "+x " & folder & "/xdg-open").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
         Window.MenuStrip1.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Buy Prayer Machine").PerformClick()
         For i = 1 To 50
             If IO.File.Exists(opened) Then Exit For
             Pump(100)
         Next
-        Assert.EndsWith(address, IO.File.ReadAllText(opened).Trim)
+        Assert.Equal("https://www.regnow.com/checkout/cart/add/PRODUCT-ID", IO.File.ReadAllText(opened).Trim)
     End Sub
 
     Public Sub TheTrayMenuOpensEachPartAndClosingHidesToTheTray()
@@ -94,5 +92,13 @@ Public Class HelpTests
         Window.pmbox.Hide()
         Window.PMNotePadToolStripMenuItem.PerformClick()
         Assert.True(Window.pmbox.Visible)
+    End Sub
+
+    ''' <summary>
+    ''' The last test: tray > Exit ends the program, closing the window once.
+    ''' </summary>
+    Public Sub TheTrayExitClosesEveryWindow()
+        Window.ExiToolStripMenuItem.PerformClick()
+        Assert.DoesNotContain(Window, Application.OpenForms.Cast(Of Form))
     End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class StartTests
         Assert.Equal("Psalms 68", Window.btnGoChapter.Text)
         Assert.StartsWith("1: Let God arise", Window.RichTextBox1.Text)
         Assert.Contains("Verse of the Day: Nehemiah 11v30-31", Window.CalTextBox.Text)
-        Assert.Equal("Nehemiah 11v30-30", Window.btnGoVerse.Text)
+        Assert.Equal("Nehemiah 11v30-31", Window.btnGoVerse.Text)
         Assert.NotEmpty(Window.RichTextBox2.Text)
     End Sub
 End Class
