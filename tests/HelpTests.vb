@@ -97,7 +97,7 @@ Public Class HelpTests
     ''' <summary>
     ''' The last test: tray > Exit ends the program, closing the window once.
     ''' </summary>
-    Public Sub TheTrayExitClosesEveryWindow()
+    Public Sub TheTrayExitClosesTheWindow()
         Window.ExiToolStripMenuItem.PerformClick()
         Assert.DoesNotContain(Window, Application.OpenForms.Cast(Of Form))
     End Sub
