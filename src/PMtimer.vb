@@ -67,6 +67,7 @@ Public Class PMtimer
 
     Private Sub PMtimer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ShowTime.Stop()
+        NotifyIcon1.Dispose()
     End Sub
 
     Private Sub PMtimer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

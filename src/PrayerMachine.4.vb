@@ -15,6 +15,7 @@ Partial Public Class PrayerMachine
         Else
             PlaySound(Sound.RegKey.ExitPM.SoundPath)
             If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
+            NotifyIcon1.Dispose()
         End If
 
 
