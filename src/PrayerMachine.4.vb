@@ -3,8 +3,9 @@ Partial Public Class PrayerMachine
 
     ''' <summary>
     ''' The close button does not end the program. A user close is cancelled, the window is hidden,
-    ''' and a balloon tip points to the tray icon. Any other close reason plays the exit sound and
-    ''' ends the application, unless the close already comes from Application.Exit.
+    ''' and a balloon tip points to the tray icon. Any other close reason plays the exit sound, ends
+    ''' the application unless the close already comes from Application.Exit, and disposes the tray
+    ''' icon, which Mono does not dispose with the form's components.
     ''' </summary>
     Private Sub PrayerMachine_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing Then
