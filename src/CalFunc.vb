@@ -148,6 +148,8 @@ Public Class CalFunc
                     genday(4, indx) = parts(5)
 
                 Loop While Not line Is Nothing
+                ' The column made for the read that found the end holds no day.
+                ReDim Preserve genday(4, indx - 1)
             End Using
         Catch ex As Exception
             ' When a read fails, the message is shown and the columns filled so far are still

@@ -206,7 +206,7 @@ Public Class OptionsPanel
         Catch ex As Exception
             ' If the split gives fewer than three parts, the index error lands here and a day name
             ' built from today's weekday number is stored instead.
-            myPM.Calendar.SelWeekly = WeekdayName(Weekday(Today, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+            myPM.Calendar.SelWeekly = WeekdayName(Weekday(Today, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
         End Try
 
         sound = New PMSound

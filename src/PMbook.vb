@@ -9,7 +9,7 @@ Public Class PMbook
     ''' that the browser's own print dialog can be used, because RichTextBox has no print support of
     ''' its own.
     ''' </summary>
-    Dim wb As New WebBrowser
+    Dim WithEvents wb As New WebBrowser
 
     ''' <summary>
     ''' Closing is turned into hiding, so the same form instance is kept. The text, the undo history
@@ -43,8 +43,10 @@ Public Class PMbook
 
         If PMTextPad.CanRedo = True Then
             RedoToolStripMenuItem.Enabled = True
+            RedoToolStripMenuItem1.Enabled = True
         Else
             RedoToolStripMenuItem.Enabled = False
+            RedoToolStripMenuItem1.Enabled = False
         End If
 
         ' Only clipboard text is checked, so Paste stays disabled when the clipboard holds only an
@@ -99,19 +101,24 @@ Public Class PMbook
         End If
     End Sub
     ''' <summary>
-    ''' Saves to the remembered name with no dialog. The file always goes into the user's Documents
-    ''' folder and is written as rich text with OLE objects left out. If no name has been remembered
-    ''' yet, the default name "PMSavedText" is put in, so that SaveAsFile offers it in the dialog.
+    ''' Saves to the remembered name with no dialog. The file goes into the remembered folder, the
+    ''' user's Documents folder until a file is opened or saved elsewhere, and is written as rich
+    ''' text with OLE objects left out, or as plain text for a ".txt" file. If no name has been
+    ''' remembered yet, the default name "PMSavedText" is put in, so that SaveAsFile offers it in
+    ''' the dialog; it is taken out again when nothing was saved there. A failed write leaves the
+    ''' pad unsaved.
     ''' </summary>
     Sub SaveFile()
         If PrayerMachine.myPMText.FileName Is Nothing Then
             PrayerMachine.myPMText.FileName = "PMSavedText"
             SaveAsFile()
+            If PrayerMachine.myPMText.Saved = False Then PrayerMachine.myPMText.FileName = Nothing
         Else
             Try
-                PMTextPad.SaveFile(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PrayerMachine.myPMText.FileName, RichTextBoxStreamType.RichNoOleObjs)
+                PMTextPad.SaveFile(PrayerMachine.myPMText.FolderName & "\" & PrayerMachine.myPMText.FileName, If(LCase(PrayerMachine.myPMText.Ext) = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichNoOleObjs))
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Prayer Machine")
+                Exit Sub
             End Try
             ' Marking the pad as saved and greying out Save records that the pad matches the disk.
             ' PMTextPad_TextChanged turns both back on at the next edit.
@@ -137,8 +144,9 @@ Public Class PMbook
     End Sub
     ''' <summary>
     ''' Clears the pad, asking first only when the shared Saved flag says there are unsaved edits.
-    ''' An answer of Yes saves and then clears. Cancel leaves everything untouched. Any other answer
-    ''' clears without saving.
+    ''' An answer of Yes saves and then clears, or leaves everything untouched when nothing was
+    ''' saved. Cancel leaves everything untouched. Any other answer clears without saving. A cleared
+    ''' pad forgets the remembered file name, so that its next Save asks for one.
     ''' </summary>
     Sub NewPad()
         If PrayerMachine.myPMText.Saved = True Then
@@ -148,6 +156,7 @@ Public Class PMbook
             Dim Result = MsgBox("Save current file before closing?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "Prayer Machine Note Pad")
             If Result = MsgBoxResult.Yes Then
                 SaveFile()
+                If PrayerMachine.myPMText.Saved = False Then Exit Sub
                 PMTextPad.Clear()
             ElseIf Result = MsgBoxResult.Cancel Then
                 Exit Sub
@@ -156,6 +165,7 @@ Public Class PMbook
             End If
 
         End If
+        PrayerMachine.myPMText.FileName = Nothing
     End Sub
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
         SaveFile()
@@ -182,28 +192,30 @@ Public Class PMbook
         PrayerMachine.myPMText.Saved = False
     End Sub
     ''' <summary>
-    ''' Asks for a target file, seeding the dialog with the remembered name and extension. It writes
-    ''' the whole pad as RichText. For example, choosing C:\Notes\a.rtf stores the FileName "a.rtf"
-    ''' and the Ext ".rtf" in the shared state for the next Save or Open.
+    ''' Asks for a target file, seeding the dialog with the remembered name, extension and folder.
+    ''' It writes the whole pad as RichText, or as plain text for a ".txt" file. For example,
+    ''' choosing C:\Notes\a.rtf stores the FileName "a.rtf", the FolderName "C:\Notes" and the Ext
+    ''' ".rtf" in the shared state for the next Save or Open. A failed write leaves the pad unsaved.
     ''' </summary>
     Sub SaveAsFile()
 
         SaveFileDialog1.FileName = PrayerMachine.myPMText.FileName
         SaveFileDialog1.DefaultExt = PrayerMachine.myPMText.Ext
         SaveFileDialog1.Filter = "Richtext files|*.rtf|Text files (*.txt)|*.txt"
-        SaveFileDialog1.InitialDirectory = PrayerMachine.myPMText.FileName
+        SaveFileDialog1.InitialDirectory = PrayerMachine.myPMText.FolderName
         Dim result = SaveFileDialog1.ShowDialog()
 
         ' Cancelling the dialog leaves the file name, the Saved flag and the Save buttons exactly
         ' as they were.
         If result = Windows.Forms.DialogResult.OK Then
             Try
-                PMTextPad.SaveFile(SaveFileDialog1.FileName, RichTextBoxStreamType.RichText)
+                PMTextPad.SaveFile(SaveFileDialog1.FileName, If(LCase(System.IO.Path.GetExtension(SaveFileDialog1.FileName)) = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
                 PrayerMachine.myPMText.FileName = System.IO.Path.GetFileName(SaveFileDialog1.FileName)
-                PrayerMachine.myPMText.FolderName = System.IO.Path.GetFullPath(SaveFileDialog1.FileName)
+                PrayerMachine.myPMText.FolderName = System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName)
                 PrayerMachine.myPMText.Ext = System.IO.Path.GetExtension(SaveFileDialog1.FileName)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly)
+                Exit Sub
             End Try
             SaveToolStripMenuItem.Enabled = False
             SaveToolStripButton.Enabled = False
@@ -214,8 +226,9 @@ Public Class PMbook
         SaveAsFile()
     End Sub
     ''' <summary>
-    ''' Offers to save unsaved edits first. Cancel stops before the file dialog is shown, Yes saves,
-    ''' and any other answer goes on and discards the edits once a file is loaded.
+    ''' Offers to save unsaved edits first. Cancel stops before the file dialog is shown, Yes saves
+    ''' and stops there when nothing was saved, and any other answer goes on and discards the edits
+    ''' once a file is loaded. A ".txt" file is loaded as plain text, any other as rich text.
     ''' </summary>
     Sub OpenPad()
         'open a previous saved file.
@@ -223,6 +236,7 @@ Public Class PMbook
             Dim Result = MsgBox("Save current file before closing?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "Prayer Machine Note Pad")
             If Result = MsgBoxResult.Yes Then
                 SaveFile()
+                If PrayerMachine.myPMText.Saved = False Then Exit Sub
 
             ElseIf Result = MsgBoxResult.Cancel Then
                 Exit Sub
@@ -237,9 +251,9 @@ Public Class PMbook
         If Result2 = Windows.Forms.DialogResult.OK Then
             ' Loading replaces the text and so raises TextChanged, which clears Saved. The flag
             ' and the buttons are therefore reset only after the load, at the end of this block.
-            PMTextPad.LoadFile(OpenFileDialog1.FileName)
+            PMTextPad.LoadFile(OpenFileDialog1.FileName, If(LCase(System.IO.Path.GetExtension(OpenFileDialog1.FileName)) = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
             PrayerMachine.myPMText.FileName = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
-            PrayerMachine.myPMText.FolderName = System.IO.Path.GetFullPath(OpenFileDialog1.FileName)
+            PrayerMachine.myPMText.FolderName = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
             PrayerMachine.myPMText.Ext = System.IO.Path.GetExtension(OpenFileDialog1.FileName)
 
             SaveToolStripMenuItem.Enabled = False
@@ -324,16 +338,16 @@ Public Class PMbook
                 ' index 10 with length 4 makes the next search start at index 14.
                 PMTextPad.Find(findDialog.FindText.Text, PMTextPad.SelectionStart + PMTextPad.SelectionLength, RichTextBoxFinds.MatchCase)
             Else
-                ' For backward searches, the start of the current selection is passed as the start
-                ' index.
-                PMTextPad.Find(findDialog.FindText.Text, PMTextPad.SelectionStart, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.Reverse)
+                ' Backward searches look through the text before the current selection, from its end
+                ' back, so the match nearest before the selection is found.
+                PMTextPad.Find(findDialog.FindText.Text, 0, PMTextPad.SelectionStart, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.Reverse)
 
             End If
         Else
             If findDialog.RadioButtonDown.Checked = True Then
-                PMTextPad.Find(findDialog.FindText.Text)
+                PMTextPad.Find(findDialog.FindText.Text, PMTextPad.SelectionStart + PMTextPad.SelectionLength, RichTextBoxFinds.None)
             Else
-                PMTextPad.Find(findDialog.FindText.Text, PMTextPad.SelectionStart, RichTextBoxFinds.Reverse)
+                PMTextPad.Find(findDialog.FindText.Text, 0, PMTextPad.SelectionStart, RichTextBoxFinds.Reverse)
             End If
         End If
 
@@ -348,14 +362,14 @@ Public Class PMbook
             If FindReplace.RadioButtonDown.Checked = True Then
                 PMTextPad.Find(FindReplace.FindText.Text, PMTextPad.SelectionStart + PMTextPad.SelectionLength, RichTextBoxFinds.MatchCase)
             Else
-                PMTextPad.Find(FindReplace.FindText.Text, PMTextPad.SelectionStart, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.Reverse)
+                PMTextPad.Find(FindReplace.FindText.Text, 0, PMTextPad.SelectionStart, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.Reverse)
 
             End If
         Else
             If FindReplace.RadioButtonDown.Checked = True Then
-                PMTextPad.Find(FindReplace.FindText.Text)
+                PMTextPad.Find(FindReplace.FindText.Text, PMTextPad.SelectionStart + PMTextPad.SelectionLength, RichTextBoxFinds.None)
             Else
-                PMTextPad.Find(FindReplace.FindText.Text, PMTextPad.SelectionStart, RichTextBoxFinds.Reverse)
+                PMTextPad.Find(FindReplace.FindText.Text, 0, PMTextPad.SelectionStart, RichTextBoxFinds.Reverse)
             End If
         End If
 
@@ -443,12 +457,16 @@ Public Class PMbook
 
 
     ''' <summary>
-    ''' Only the plain Text is handed to the browser, so fonts and colours are not printed. Line
-    ''' feeds become HTML line breaks: for example, "Amen\nPeace" is printed as two lines, "Amen"
-    ''' and "Peace".
+    ''' Only the plain Text is handed to the browser, so fonts and colours are not printed. It is
+    ''' escaped as HTML, so "&lt;" and "&amp;" print as typed, and line feeds become HTML line
+    ''' breaks: for example, "Amen\nPeace" is printed as two lines, "Amen" and "Peace". The print
+    ''' dialog opens in wb_DocumentCompleted, once the browser has loaded the page.
     ''' </summary>
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
-        wb.DocumentText = PMTextPad.Text.Replace(vbLf, "<br />")
+        wb.DocumentText = System.Net.WebUtility.HtmlEncode(PMTextPad.Text).Replace(vbLf, "<br />")
+    End Sub
+
+    Private Sub wb_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
         wb.ShowPrintDialog()
     End Sub
 

@@ -136,8 +136,8 @@ Public Class PMtimer
         ' Chapter mode uses fixed pixel widths and a 300px-high scroll box to fit the larger
         ' 515x400 window set in New.
         If task = "cad" Then
-            Wvbox = "488"
-            Wvers = "500"
+            Wvbox = "488px"
+            Wvers = "500px"
             vbox = "300"
         End If
 
@@ -146,11 +146,11 @@ Public Class PMtimer
         myHTML = myHTML & ""
         myHTML = myHTML & "<style type='text/css'>"
         myHTML = myHTML & "body{margin: 1px;}"
-        myHTML = myHTML & ".versbox {width: " & Wvers & "px;height: 117px;}"
+        myHTML = myHTML & ".versbox {width: " & Wvers & ";height: 117px;}"
         myHTML = myHTML & ".style5 {width: 126px; font-size: x-small; font-family: Verdana; }"
         myHTML = myHTML & ".btnstyle{font-family: 'Arial Black'; font-size: x-small; background-color: #FF3300; color: #FFFF00; height: 20px;}"
         myHTML = myHTML & ".style8 {width: 388px; color: #FFFF66;}"
-        myHTML = myHTML & ".vbox {overflow: auto; width: " & Wvbox & "px; height: " & vbox & "px; font-family: Andalus;}"
+        myHTML = myHTML & ".vbox {overflow: auto; width: " & Wvbox & "; height: " & vbox & "px; font-family: Andalus;}"
 
         myHTML = myHTML & "</style>"
 

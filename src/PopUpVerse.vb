@@ -11,6 +11,10 @@ Public Class PopUpVerse
     Private WithEvents timer2 As Windows.Forms.Timer
     Private myPM As New PM
     Private Snd As PMSound
+    ''' <summary>
+    ''' When the last tick ran; a show time after it and up to the current tick is due.
+    ''' </summary>
+    Private lastTick As Date = Now
 #End Region
 
 #Region "subs"
@@ -73,6 +77,18 @@ Public Class PopUpVerse
         End If
 
     End Sub
+    ''' <summary>
+    ''' True when the show time, a time of day, lies after the last tick and not after tickTime, so
+    ''' the one tick that first reaches it shows the pop-up, even when a tick comes late and skips
+    ''' that second. An empty or unreadable show time is never due.
+    ''' </summary>
+    Function Due(ByVal showtime As String, ByVal tickTime As Date) As Boolean
+        Dim s As Date
+        If Not Date.TryParse(showtime, s) Then Return False
+        s = lastTick.Date + s.TimeOfDay
+        If s <= lastTick Then s = s.AddDays(1)
+        Return s <= tickTime
+    End Function
 #End Region
 
 
@@ -95,6 +111,7 @@ Public Class PopUpVerse
     ''' on one tick.
     ''' </summary>
     Private Sub timer1_Tick(sender As Object, e As System.EventArgs) Handles tickTimer.Tick
+        Dim tickTime As Date = Now
         'dailychapter
         If myPM.Config.AutoRunCad Then
 
@@ -103,11 +120,9 @@ Public Class PopUpVerse
                 Case 0
                     ' Option 0 is weekly: SelWeekly must equal today's full weekday name as
                     ' formatted by the system.
-                    If dc.SelWeekly = WeekdayName(Weekday(Today, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System) Then
-                        ' TimeOfDay converted to a string is matched exactly against DCshowtime,
-                        ' so the pop-up fires only on the one tick whose second matches.
-                        Dim t As String = Replace(TimeOfDay, "#", "")
-                        If dc.DCshowtime = t Then
+                    If dc.SelWeekly = WeekdayName(Weekday(Today, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday) Then
+                        ' The pop-up fires on the one tick that first reaches DCshowtime.
+                        If Due(dc.DCshowtime, tickTime) Then
                             Dim pop As New PMtimer("cad")
                             pop.Show()
                             PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
@@ -116,8 +131,7 @@ Public Class PopUpVerse
                 Case 1
                     ' With Sunday as day 1, values 2 to 6 are Monday to Friday.
                     If Weekday(Today, FirstDayOfWeek.Sunday) > 1 And Weekday(Today, FirstDayOfWeek.Sunday) < 7 Then
-                        Dim t As String = Replace(TimeOfDay, "#", "")
-                        If dc.DCshowtime = t Then
+                        If Due(dc.DCshowtime, tickTime) Then
                             Dim pop As New PMtimer("cad")
                             pop.Show()
                             PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
@@ -127,16 +141,14 @@ Public Class PopUpVerse
 
                     ' Weekend only: 1 is Sunday and 7 is Saturday.
                     If Weekday(Today, FirstDayOfWeek.Sunday) = 1 Or Weekday(Today, FirstDayOfWeek.Sunday) = 7 Then
-                        Dim t As String = Replace(TimeOfDay, "#", "")
-                        If dc.DCshowtime = t Then
+                        If Due(dc.DCshowtime, tickTime) Then
                             Dim pop As New PMtimer("cad")
                             pop.Show()
                             PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
                         End If
                     End If
                 Case 3
-                    Dim t As String = Replace(TimeOfDay, "#", "")
-                    If dc.DCshowtime = t Then
+                    If Due(dc.DCshowtime, tickTime) Then
                         Dim pop As New PMtimer("cad")
                         pop.Show()
                         PlaySound(Snd.RegKey.ChapterAlert.SoundPath)
@@ -149,22 +161,22 @@ Public Class PopUpVerse
             Dim dv As pmcalendar = myPM.Calendar
             Select Case dv.DailyVerseOption
                 Case 0
-                    Dim t As String = Replace(TimeOfDay, "#", "")
-                    If dv.DVshowtime = t Then
+                    If Due(dv.DVshowtime, tickTime) Then
                         Dim pop As New PMtimer("vod")
                         pop.Show()
                         PlaySound(Snd.RegKey.VerseAlert.SoundPath)
 
                     End If
                 Case 1
-                    ' Hourly: shows when a tick lands at minute 0, second 0 of any hour.
-                    If Now.Minute = 0 And Now.Second = 0 Then
+                    ' Hourly: shows on the first tick of each hour.
+                    If tickTime.Hour <> lastTick.Hour Then
                         Dim pop As New PMtimer("vod")
                         pop.Show()
                         PlaySound(Snd.RegKey.VerseAlert.SoundPath)
                     End If
             End Select
         End If
+        lastTick = tickTime
 
     End Sub
 End Class

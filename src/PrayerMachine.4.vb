@@ -269,12 +269,13 @@ Partial Public Class PrayerMachine
 
 
         ' Shrinks the range so the start verse leaves room for the span. For a 20-verse chapter
-        ' with count 3, vrs goes from 21 to 19, Verse is 1 to 18, and toVerse is Verse plus 3.
-        ' getText only returns rows that exist.
-        vrs = vrs - (count - 1)
+        ' with count 3, vrs goes from 21 to 19, Verse is 1 to 18, and toVerse is Verse plus 2, so
+        ' the range holds count verses. vrs stays at least 2, so that getNum can return 1 for a
+        ' chapter shorter than the span; getText only returns rows that exist.
+        vrs = Math.Max(vrs - (count - 1), 2)
 
         randomVerse.Verse = getNum(vrs)
-        randomVerse.toVerse = randomVerse.Verse + count
+        randomVerse.toVerse = randomVerse.Verse + count - 1
         pmProgressBar1.Visible = False
 
 
@@ -411,7 +412,7 @@ Partial Public Class PrayerMachine
     Sub bibleText(ByVal bbltxt As Integer)
         RichTextBox1.Clear()
         RichTextBox1.BackColor = Color.Yellow
-        lblchapternav.Text = UCase(selbook.SelectedItem) & " Chapter " & CInt(SelChapter.SelectedItem) & " Verse 1 to " & selVerse.Items.Count
+        lblchapternav.Text = UCase(selbook.SelectedItem) & " Chapter " & CInt(SelChapter.SelectedItem) & " Verse 1 to " & selVerse.Items.Count - 1
 
         RichTextBox2.Clear()
         For Each r As DataRow In kjvDS.Tables("BibleTable").Rows

@@ -40,9 +40,9 @@ Partial Public Class PrayerMachine
     ''' </summary>
     Public Sub bibleVerseNxt()
 
-        ' The guard lets inx reach selVerse's item count. With 5 verse items and inx at 4, inx
-        ' becomes 5, and the next call does nothing.
-        If inx < selVerse.Items.Count() Then
+        ' The guard stops inx at the last verse: selVerse's item count less its "Verse" placeholder.
+        ' With 5 verse items, inx at 3 becomes 4, and at 4 the call does nothing.
+        If inx < selVerse.Items.Count() - 1 Then
             inx = inx + 1
             RichTextBox2.Clear()
             For Each row As DataRow In kjvDS.Tables("BibleTable").Rows()
@@ -65,12 +65,12 @@ Partial Public Class PrayerMachine
     End Sub
 
     ''' <summary>
-    ''' Mirror of bibleVerseNxt going backward. It steps only while inx is above zero, so from 1 inx
-    ''' falls to 0.
+    ''' Mirror of bibleVerseNxt going backward. It steps only while inx is above 1, so it stops at
+    ''' the first verse.
     ''' </summary>
     Public Sub bibleVersePrv()
 
-        If inx > 0 Then
+        If inx > 1 Then
             inx = inx - 1
             RichTextBox2.Clear()
             For Each row As DataRow In kjvDS.Tables("BibleTable").Rows()

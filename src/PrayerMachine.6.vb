@@ -151,16 +151,17 @@ Partial Public Class PrayerMachine
     ''' Writes the chapter view to My Documents, naming the file after lblchapternav with its "Daily
     ''' Scriptures: " prefix removed; "Daily Scriptures: John 3" becomes "John 3.rtf". RichNoOleObjs
     ''' writes RTF without embedded OLE objects. A write error, such as a title with characters a
-    ''' file name can't hold, is shown as its message rather than raised.
+    ''' file name can't hold, is shown as its message rather than raised, and False is returned.
     ''' </summary>
-    Sub SaveWholeChapter()
+    Function SaveWholeChapter() As Boolean
         Try
             RichTextBox1.SaveFile(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & Replace(lblchapternav.Text, "Daily Scriptures: ", "") & ".rtf", RichTextBoxStreamType.RichNoOleObjs)
             MsgBox("Chapter saved successfull, in " & Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & lblchapternav.Text & ".rtf" & vbNewLine & "Open My documents")
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-    End Sub
+    End Function
     Private Sub btnSaveChapter_Click(sender As System.Object, e As System.EventArgs) Handles btnSaveChapter.Click
         SaveWholeChapter()
     End Sub
@@ -286,7 +287,7 @@ Partial Public Class PrayerMachine
 
     ''' <summary>
     ''' Animates Panel4 open in 3-pixel steps, spinning on Timer (seconds since midnight) for about
-    ''' 10 ms per step, then sets the exact height. OpenPanel(88) passes through 3, 6, ... 87 and
+    ''' 10 ms per step, or until Timer goes back to 0 at midnight, then sets the exact height. OpenPanel(88) passes through 3, 6, ... 87 and
     ''' ends at 88. Nothing happens if the panel already has that height. Panel heights act as
     ''' state: 30 means the title form is open, 88 the verse form, and 1 closed.
     ''' </summary>
@@ -302,7 +303,7 @@ Partial Public Class PrayerMachine
                 x = Microsoft.VisualBasic.DateAndTime.Timer
                 t = x + 0.01
 
-                While Microsoft.VisualBasic.DateAndTime.Timer < t
+                While Microsoft.VisualBasic.DateAndTime.Timer < t And Microsoft.VisualBasic.DateAndTime.Timer >= x
                 End While
 
             Next h
@@ -322,7 +323,7 @@ Partial Public Class PrayerMachine
             Panel4.Height = i
             x = Microsoft.VisualBasic.DateAndTime.Timer
             t = x + 0.01
-            While Microsoft.VisualBasic.DateAndTime.Timer < t
+            While Microsoft.VisualBasic.DateAndTime.Timer < t And Microsoft.VisualBasic.DateAndTime.Timer >= x
             End While
 
         Next i
@@ -345,7 +346,7 @@ Partial Public Class PrayerMachine
                 x = Microsoft.VisualBasic.DateAndTime.Timer
                 t = x + 0.005
 
-                While Microsoft.VisualBasic.DateAndTime.Timer < t
+                While Microsoft.VisualBasic.DateAndTime.Timer < t And Microsoft.VisualBasic.DateAndTime.Timer >= x
                 End While
 
             Next h
@@ -365,7 +366,7 @@ Partial Public Class PrayerMachine
                 ListVerses.Height = i
                 x = Microsoft.VisualBasic.DateAndTime.Timer
                 t = x + 0.005
-                While Microsoft.VisualBasic.DateAndTime.Timer < t
+                While Microsoft.VisualBasic.DateAndTime.Timer < t And Microsoft.VisualBasic.DateAndTime.Timer >= x
                 End While
 
             Next i
@@ -619,7 +620,8 @@ Partial Public Class PrayerMachine
     End Sub
 
     ''' <summary>
-    ''' Deletes by the ID held in the item's third column, then rebuilds the tree.
+    ''' Deletes by the ID held in the item's third column, takes the item off the verse list, then
+    ''' rebuilds the tree.
     ''' </summary>
     Private Sub btnDelFavVerse_Click(sender As System.Object, e As System.EventArgs) Handles btnDelFavVerse.Click
         If ListVerses.SelectedIndices.Count > 0 Then
@@ -628,6 +630,7 @@ Partial Public Class PrayerMachine
                 Dim selChild As String = ListVerses.SelectedItems(0).SubItems(2).Text
                 Dim myPMDB As New PMDBLib.PMDataBase
                 myPMDB.CreateOleDbCommand("DELETE * FROM myVerses WHERE ID = " & selChild)
+                ListVerses.SelectedItems(0).Remove()
                 getList()
             End If
         Else
@@ -649,21 +652,23 @@ Partial Public Class PrayerMachine
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveToolStripMenuItem.Click
-        SaveWholeChapter()
-        MsgBox("Chapter saved successfull, in " & Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & lblchapternav.Text & ".rtf" & vbNewLine & "Open My documents")
-        StatusLabel.Text = "Saved successfull"
+        If SaveWholeChapter() Then
+            MsgBox("Chapter saved successfull, in " & Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & lblchapternav.Text & ".rtf" & vbNewLine & "Open My documents")
+            StatusLabel.Text = "Saved successfull"
+        End If
     End Sub
 
     ''' <summary>
-    ''' Loads the chosen file into the chapter view and titles it with the file name minus its
-    ''' extension, so "John 3.rtf" gives "John 3". Load errors are shown as messages.
+    ''' Loads the chosen file into the chapter view, a ".txt" file as plain text and any other as
+    ''' rich text, and titles it with the file name minus its extension, so "John 3.rtf" gives
+    ''' "John 3". Load errors are shown as messages.
     ''' </summary>
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         OpenFileDialog1.Filter = "Richtext files|*.rtf|Text files (*.txt)|*.txt"
         Dim DialogResult As System.Windows.Forms.DialogResult = OpenFileDialog1.ShowDialog
         If DialogResult = System.Windows.Forms.DialogResult.OK Then
             Try
-                RichTextBox1.LoadFile(OpenFileDialog1.FileName)
+                RichTextBox1.LoadFile(OpenFileDialog1.FileName, If(LCase(IO.Path.GetExtension(OpenFileDialog1.FileName)) = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
                 PMUserMode(2)
                 lblchapternav.Text = Replace(IO.Path.GetFileName(OpenFileDialog1.FileName), IO.Path.GetExtension(OpenFileDialog1.FileName), "")
                 StatusLabel.Text = "File Opened ('" & lblchapternav.Text & "')"

@@ -594,9 +594,13 @@ Partial Public Class PrayerMachine
 #Region "Printing"
 
     Private Sub PrintChapterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintChapterToolStripMenuItem.Click, PrintToolStripButton.Click
-        ' Line feeds become HTML breaks so the browser keeps the chapter's line layout when
-        ' printing.
-        wb.DocumentText = RichTextBox1.Text.Replace(vbLf, "<br />")
+        ' The text is escaped as HTML and line feeds become HTML breaks, so the browser keeps the
+        ' chapter's text and line layout when printing. The print dialog opens in
+        ' wb_DocumentCompleted, once the browser has loaded the page.
+        wb.DocumentText = System.Net.WebUtility.HtmlEncode(RichTextBox1.Text).Replace(vbLf, "<br />")
+    End Sub
+
+    Private Sub wb_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
         wb.ShowPrintDialog()
     End Sub
 

@@ -238,10 +238,10 @@ Partial Public Class PrayerMachine
     ''' </summary>
     Public CalListMode As String = "verse"
     ''' <summary>
-    ''' wb is not declared WithEvents, so its events can only be wired with AddHandler. It is also
-    ''' not added to any Controls collection by this declaration.
+    ''' wb is declared WithEvents, so that printing can wait for its DocumentCompleted. It is not
+    ''' added to any Controls collection by this declaration.
     ''' </summary>
-    Private wb As New WebBrowser
+    Private WithEvents wb As New WebBrowser
 
     ''' <summary>
     ''' The controls exist only after InitializeComponent returns, so any code that touches them

@@ -4,9 +4,9 @@ Public Class Timer1
     Private Shared aTimer As System.Timers.Timer
 
     ''' <summary>
-    ''' Every 10 seconds, OnTimedEvent creates a new PMbook and writes "OOOOOO" into its PMTextPad
-    ''' selection; the Elapsed handler runs on a thread-pool thread since no SynchronizingObject is
-    ''' set.
+    ''' Every 10 seconds, OnTimedEvent writes "OOOOOO" into the selection of the open notepad's
+    ''' PMTextPad; the main window is the SynchronizingObject, so the Elapsed handler runs on the UI
+    ''' thread.
     ''' </summary>
     Public Shared Sub Main()
         ' Create a timer with a ten second interval.
@@ -15,13 +15,14 @@ Public Class Timer1
         ' Hook up the Elapsed event for the timer.  
         AddHandler aTimer.Elapsed, AddressOf OnTimedEvent
         aTimer.Interval = 10000
+        aTimer.SynchronizingObject = PrayerMachine
 
         aTimer.Enabled = True
 
         GC.KeepAlive(aTimer)
     End Sub
     Private Shared Sub OnTimedEvent(source As Object, e As ElapsedEventArgs)
-        Dim bok As New PMbook
+        Dim bok As PMbook = PrayerMachine.pmbox
         bok.PMTextPad.SelectedText = "OOOOOO"
     End Sub
 End Class

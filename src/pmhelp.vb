@@ -98,7 +98,7 @@ Public Class pmhelp
         txt += "<p><b>Add Selected scripture to Favorite</b>" & _
         "<ol><li>Switch to Bible mode <img alt='' src='" & path & "openbook.gif' style='width: 15px' /></li>" & _
         "<li>Click the Click on <img alt='' src='" & path & "bluplus.gif' style='width: 15px' /> on the toolbar</li>" & _
-        "<li></li>Repeat the above Steps 4 -6<li></ol></p>"
+        "<li>Repeat the above Steps 4 -6</li></ol></p>"
         txt += "<p><b>How to remove Title from Favorite</b>" & _
         "<ol><li>Click Favorite Tab</li>" & _
         "<li>Select category</li>" & _
@@ -253,10 +253,10 @@ Public Class pmhelp
         "<li>Check Run Chapter a Day</li>" & _
         "<li>Under the Schedules tab select desire options</li>" & _
         "<li>Click Apply and Ok  </li></ol></p>"
-        ' The daily-verse procedure reuses steps 1 to 4 of the list above by number, then adds its
+        ' The daily-verse procedure reuses steps 1 to 5 of the list above by number, then adds its
         ' own steps.
         txt += "<p><b>To setup a daily verse to show at a specify time,</b>" & _
-        "<ol><li>Follow the above steps 1 to 4 </li>" & _
+        "<ol><li>Follow the above steps 1 to 5 </li>" & _
         "<li>Checked Run Daily Verses</li>" & _
         "<li>Under the Schedules tab select desire options</li>" & _
         "<li>Click Apply and Ok  </li></ol></p>"

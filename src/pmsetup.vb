@@ -72,9 +72,9 @@ Public Class pmsetup
         sc.toVerse = 32
         mp.Calendar.PADStartChapter = sc
         mp.Calendar.PADStartDate = Today
-        ' Stores a full, not abbreviated, weekday name as text, derived from today's date and the
-        ' system's first day of the week.
-        mp.Calendar.SelWeekly = WeekdayName(Weekday(Today), False, FirstDayOfWeek.System)
+        ' Stores a full, not abbreviated, weekday name as text, derived from today's weekday
+        ' number, which counts from Sunday.
+        mp.Calendar.SelWeekly = WeekdayName(Weekday(Today), False, FirstDayOfWeek.Sunday)
         mp.Calendar.Verse = True
         mp.Calendar.Verses = True
     End Sub

@@ -88,7 +88,7 @@ Public Class RandomTests
         Dim verses = Plan("RanVOD.txt"), chapters = Plan("RanCAD.txt")
         Assert.Equal({365, 365}, {verses.Length, chapters.Length})
         Assert.Equal({"1", "365"}, {verses(0)(0), verses(364)(0)})
-        Assert.All(chapters, Sub(p) Assert.Equal(CInt(p(4)) + 1, CInt(p(5))))
+        Assert.All(chapters, Sub(p) Assert.Equal(p(4), p(5)))
 
         Window.btnDailyVerses.PerformClick()
         Assert.Equal(2, Window.cadlist.Items.Count)

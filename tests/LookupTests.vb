@@ -61,6 +61,7 @@ Public Class LookupTests
         Window.ToolStripButton1.PerformClick()
         Window.ToolStripButton5.PerformClick()
         Assert.Equal(25, Window.selVerse.SelectedIndex)
+        Assert.StartsWith("25: To the only wise God", Window.RichTextBox2.Text)
         Using d As New Dialogs(DialogResult.OK)
             Window.btnNextChapter.PerformClick()
             Assert.Equal({"Maximum 1 Chapters in the Book of Jude!"}, d.Seen)
@@ -71,7 +72,7 @@ Public Class LookupTests
         Window.ToolStripButton1.PerformClick()
         Window.btnPrevious.PerformClick()
         Assert.Equal(1, Window.selVerse.SelectedIndex)
-        Assert.Empty(Window.RichTextBox2.Text)
+        Assert.StartsWith("1: Jude, the servant", Window.RichTextBox2.Text)
     End Sub
 
     Public Sub VerseOfTheDayPanel()
@@ -81,7 +82,7 @@ Public Class LookupTests
         Dim shown = Window.lblShowverse.Text
         Dim parts = Split(Replace(Replace(Replace(shown, ": ", "|"), " v ", "|"), " - ", "|"), "|")
         Assert.Equal(4, parts.Length)
-        Assert.Equal(CInt(parts(2)) + 3, CInt(parts(3)))
+        Assert.Equal(CInt(parts(2)) + 2, CInt(parts(3)))
         Assert.NotEmpty(Window.RichTextBox2.Text)
         Window.ToolStripButton2.PerformClick()
         Assert.Equal(parts(0), Window.selbook.SelectedItem)

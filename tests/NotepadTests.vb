@@ -91,6 +91,53 @@ Public Class NotepadTests
         Assert.Empty(Pad.Text)
     End Sub
 
+    Public Sub FilesKeepTheirFolderAndTypeAndUnsavedTextIsKept()
+        Dim documents = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim psalm = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(documents, "notes")).FullName, "psalm.txt")
+        IO.File.WriteAllText(psalm, "The LORD is my shepherd;" & vbLf & "I shall not want.")
+        Window.myPMText.Saved = True
+        Using Dialogs.FileName(psalm)
+            Window.pmbox.OpenToolStripButton.PerformClick()
+        End Using
+        Assert.Equal("The LORD is my shepherd;" & vbLf & "I shall not want.", Text.TrimEnd(vbLf))
+        Pad.Text = "Goodness and mercy"
+        Window.pmbox.SaveToolStripButton.PerformClick()
+        Assert.Equal("Goodness and mercy", IO.File.ReadAllText(psalm).Trim)
+        Assert.False(IO.File.Exists(IO.Path.Combine(documents, "psalm.txt")))
+        Window.pmbox.PrintToolStripButton.PerformClick()
+
+        Window.pmbox.NewToolStripButton.PerformClick()
+        Pad.Text = "Selah"
+        Using d As New Dialogs(Sub(f) f.DialogResult = If(f.Text = "Prayer Machine Note Pad", DialogResult.Yes, DialogResult.Cancel))
+            Window.pmbox.SaveToolStripButton.PerformClick()
+            Window.pmbox.NewToolStripButton.PerformClick()
+            Assert.Equal(3, d.Seen.Count)
+        End Using
+        Assert.Equal("Selah", Text)
+        Assert.Equal("Goodness and mercy", IO.File.ReadAllText(psalm).Trim)
+
+        Window.myPMText.FileName = "psalm.rtf"
+        Window.myPMText.FolderName = IO.Path.Combine(documents, "no such folder")
+        Using New Dialogs(DialogResult.OK)
+            Window.pmbox.SaveToolStripButton.PerformClick()
+        End Using
+        Assert.True(Window.pmbox.SaveToolStripButton.Enabled)
+        Using d As New Dialogs(Sub(f)
+                                   If Not f.Controls.OfType(Of ComboBox).Any Then f.DialogResult = DialogResult.OK : Return
+                                   f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = "/proc/amen.rtf"
+                                   f.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                               End Sub)
+            Window.pmbox.SaveAsToolStripMenuItem.PerformClick()
+            Assert.Equal(2, d.Seen.Count)
+        End Using
+        Assert.True(Window.pmbox.SaveToolStripButton.Enabled)
+        Dim amen = IO.Path.Combine(documents, "amen.txt")
+        Using Dialogs.FileName(amen)
+            Window.pmbox.SaveAsToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal("Selah", IO.File.ReadAllText(amen).Trim)
+    End Sub
+
     Public Sub EditsAreUndoneRedoneCutCopiedPastedAndDeleted()
         Pad.Clear()
         Pad.SelectedText = "Blessed are the meek"

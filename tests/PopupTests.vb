@@ -20,6 +20,30 @@ Public Class PopupTests
         page.Close()
     End Sub
 
+    Public Sub AWeeklyChapterShowsOnItsDayWhereWeeksStartOnMondayThoughTheTickComesLate()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim mondayFirst = CType(culture.Clone, Globalization.CultureInfo)
+        mondayFirst.DateTimeFormat.FirstDayOfWeek = DayOfWeek.Monday
+        Threading.Thread.CurrentThread.CurrentCulture = mondayFirst
+        Try
+            Dim calendar = New PM().Calendar
+            calendar.DailyChapterOption = 0
+            calendar.SelWeekly = Today.ToString("dddd")
+            calendar.DCshowtime = CStr(TimeOfDay.AddSeconds(2))
+            Dim schedule As New PopUpVerse(PrayerMachine.PrayerMachine.Sound)
+            ' No tick runs while the program is busy, so none lands in the show time's second.
+            Threading.Thread.Sleep(3500)
+            Pump(1500)
+            schedule.Dispose()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Dim daily = New CalFunc().GetDailyChapter(Today)
+        Dim page = Application.OpenForms.OfType(Of PMtimer).Single
+        Assert.StartsWith("PM Daily Scriptures - " & daily.BookName & " " & daily.Chapter & "v1", page.Text)
+        page.Close()
+    End Sub
+
     Public Sub AVersePageStepsThroughItsChapterAndHandsItOn()
         Dim page As New PMtimer("vod")
         page.Show()
