@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Data.DataSet
 Imports System
 Imports PrayerMachine.PrayerMachineLibrary
 Imports PrayerMachine.PMDBLib
