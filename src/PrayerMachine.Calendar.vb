@@ -578,7 +578,7 @@ Partial Public Class PrayerMachine
 
 #Region "Lookups"
 
-    Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ' Loads the stored vod into the lookup combos first, then shows text starting at its
         ' verse; errors from either step other than SetLookup end in a message box.
         SetLookup(vod)

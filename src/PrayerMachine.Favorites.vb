@@ -43,7 +43,7 @@ Partial Public Class PrayerMachine
 #End Region
 
 #Region "Bible Verse of Day"
-    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles btnPrevious.Click
+    Private Sub btnPrevious_Click(sender As System.Object, e As System.EventArgs) Handles btnPrevious.Click
         bibleVersePrv()
     End Sub
 
@@ -99,7 +99,7 @@ Partial Public Class PrayerMachine
     ''' Index 0 of SelChapter is not a chapter, since SelectedFavorite requires an index above 0, so
     ''' stepping back stops at 1. bibleText(1) then shows the chapter from verse 1.
     ''' </summary>
-    Private Sub ToolStripButton6_Click(sender As System.Object, e As System.EventArgs) Handles btnPrevChapter.Click
+    Private Sub btnPrevChapter_Click(sender As System.Object, e As System.EventArgs) Handles btnPrevChapter.Click
         If SelChapter.SelectedIndex > 1 Then
             SelChapter.SelectedIndex -= 1
             bibleText(1)
@@ -112,7 +112,7 @@ Partial Public Class PrayerMachine
     ''' a chapter: a book with 5 chapters has 6 items, and stepping past index 5 shows "Maximum 5
     ''' Chapters".
     ''' </summary>
-    Private Sub ToolStripButton7_Click(sender As System.Object, e As System.EventArgs) Handles btnNextChapter.Click
+    Private Sub btnNextChapter_Click(sender As System.Object, e As System.EventArgs) Handles btnNextChapter.Click
         If SelChapter.SelectedIndex < SelChapter.Items.Count Then
             Try
                 SelChapter.SelectedIndex += 1
@@ -485,9 +485,9 @@ Partial Public Class PrayerMachine
     ''' <summary>
     ''' For a title node, lists its verses and opens the list; for the root, collapses the list.
     ''' Each item's text has the form book: chapter v verse - endverse, with no spaces around v and
-    ''' the dash, e.g. "John: 3v16-18", and ListVerses_Click splits that text apart again. The
-    ''' second column holds the first 40 characters of the verse text plus "...". The third holds
-    ''' the row's first column, which btnDelFavVerse uses as the ID.
+    ''' the dash, e.g. "John: 3v16-18", and ListVerses_SelectedIndexChanged splits that text apart
+    ''' again. The second column holds the first 40 characters of the verse text plus "...". The
+    ''' third holds the row's first column, which btnDelFavVerse uses as the ID.
     ''' </summary>
     Sub ListFVerse()
         If CategoryList.SelectedNode.Level = 2 Then
@@ -520,7 +520,7 @@ Partial Public Class PrayerMachine
     ''' the chapter and verse indices are set directly, and bibleText starts at the first verse. Any
     ''' failure while setting them is shown as a message.
     ''' </summary>
-    Private Sub ListVerses_Click(sender As System.Object, e As System.EventArgs) Handles ListVerses.SelectedIndexChanged
+    Private Sub ListVerses_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListVerses.SelectedIndexChanged
         If ListVerses.SelectedIndices.Count > 0 Then
             Dim lvi As ListViewItem = ListVerses.SelectedItems(0)
             PMUserMode(1)
