@@ -30,8 +30,8 @@ Public Class PMtimer
         InitializeComponent()
         task = cmnd
 
-        ' The data must be loaded before the Select, because randomVerse, selbook and SelChapter
-        ' all scan kjvDS.
+        ' The data must be loaded before the Select, because randomVerse, CountChapters and
+        ' CountVerses all scan kjvDS.
         kjvDS = kjvdb.smDataAdapter(kjvDS)
 
         ' The lines after the Select read MyScripture, so one of the two cases must have set it.
@@ -55,8 +55,8 @@ Public Class PMtimer
         End Select
 
 
-        MaxChapter = selbook(MyScripture.BookName)
-        MaxVerse = SelChapter(MyScripture.BookName, MyScripture.Chapter)
+        MaxChapter = CountChapters(MyScripture.BookName)
+        MaxVerse = CountVerses(MyScripture.BookName, MyScripture.Chapter)
         ' For "vod" this replaces randomVerse's Verse + count, so Next can step to the chapter's
         ' last verse. In a 31-verse chapter the label reads "Verse 5 of 31".
         MyScripture.toVerse = MaxVerse
@@ -71,12 +71,12 @@ Public Class PMtimer
     End Sub
 
     Private Sub PMtimer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' y holds the left edge and x the top, so the form sits in the bottom-right corner of the
+        ' x holds the left edge and y the top, so the form sits in the bottom-right corner of the
         ' working area. For a 1920x1040 area and a 415x164 form that is (1505, 876).
-        Dim y As Integer = My.Computer.Screen.WorkingArea.Width - Me.Width
+        Dim x As Integer = My.Computer.Screen.WorkingArea.Width - Me.Width
 
-        Dim x As Integer = My.Computer.Screen.WorkingArea.Height - Me.Height
-        Me.Location = New Point(y, x)
+        Dim y As Integer = My.Computer.Screen.WorkingArea.Height - Me.Height
+        Me.Location = New Point(x, y)
 
         VerseCon()
         Timer1.Interval = 1000
@@ -186,7 +186,7 @@ Public Class PMtimer
     End Function
     ''' <summary>
     ''' Picks a random book, then a random chapter, then a random verse. The chapter and verse
-    ''' counts come from the same counting loop used by selbook.
+    ''' counts come from the same counting loop used by CountChapters.
     ''' </summary>
     Function randomVerse(ByVal count As Integer) As PMDBLib.BibleVerses
         Dim rBibleVerse As New PMDBLib.BibleVerses
@@ -240,7 +240,7 @@ Public Class PMtimer
     ''' Counts the named book's chapters with the ordered-row counter and returns the count. Rows
     ''' for chapters 1..50 end at 51, so it returns 50.
     ''' </summary>
-    Function selbook(ByVal book As String) As Integer
+    Function CountChapters(ByVal book As String) As Integer
         Dim countr As Integer = 1
         For Each row As DataRow In kjvDS.Tables("BibleTable").Rows
             If row(1) = book Then
@@ -255,7 +255,7 @@ Public Class PMtimer
     ''' <summary>
     ''' Counts the verses in one chapter of the named book the same way.
     ''' </summary>
-    Function SelChapter(ByVal book As String, ByVal chapter As Integer) As Integer
+    Function CountVerses(ByVal book As String, ByVal chapter As Integer) As Integer
         Dim countr As Integer = 1
         For Each row As DataRow In kjvDS.Tables("BibleTable").Rows
             If row(1) = book Then
@@ -331,13 +331,13 @@ Public Class PMtimer
     ''' follows on the same insertion point. The text keeps the "&lt;br /&gt;" separators getText
     ''' builds for HTML.
     ''' </summary>
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPMPad.Click
+    Private Sub btnPMPad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPMPad.Click
         PrayerMachine.pmbox.PMTextPad.SelectedText = getText(MyScripture)
         PrayerMachine.pmbox.PMTextPad.SelectedText = "(" & MyScripture.BookName & " " & MyScripture.Chapter & " " & MyScripture.Verse & ")" & vbCrLf
         PrayerMachine.pmbox.Show()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFavorites.Click
+    Private Sub btnFavorites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFavorites.Click
         PrayerMachine.AddThisVerse(MyScripture)
         PrayerMachine.Show()
     End Sub
@@ -351,10 +351,10 @@ Public Class PMtimer
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles any click on the toolbar. Stopping ShowTime cancels the
-    ''' auto-close and freezes the countdown.
+    ''' Any click on the toolbar stops ShowTime, which cancels the auto-close and freezes the
+    ''' countdown.
     ''' </summary>
-    Private Sub PMtimer_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip1.Click
+    Private Sub ToolStrip1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip1.Click
         ShowTime.Stop()
 
     End Sub

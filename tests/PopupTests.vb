@@ -83,7 +83,7 @@ Public Class PopupTests
         Assert.Equal("PM Daily Scriptures - " & daily.BookName & " " & daily.Chapter & "v1", page.Text)
         Assert.Contains("Daily Scripture: - " & daily.BookName & " " & daily.Chapter & " 1", page.cadHTML())
         Assert.StartsWith("1 - ", page.getText(New PMDBLib.BibleVerses With {.BookName = daily.BookName, .Chapter = daily.Chapter, .Verse = 1, .toVerse = 2}))
-        Raise(page, "PMtimer_MouseHover")
+        Raise(page, "ToolStrip1_Click")
         Assert.False(page.ShowTime.Enabled)
         page.Close()
     End Sub
