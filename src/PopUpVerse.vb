@@ -8,7 +8,7 @@ Public Class PopUpVerse
     ''' Fires every second; its tick compares the clock with the configured show times.
     ''' </summary>
     Private WithEvents tickTimer As Windows.Forms.Timer
-    Private WithEvents timer2 As Windows.Forms.Timer
+    Private WithEvents verseTimer As Windows.Forms.Timer
     Private myPM As New PM
     Private Snd As PMSound
     ''' <summary>
@@ -32,7 +32,7 @@ Public Class PopUpVerse
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        timer2 = New Windows.Forms.Timer
+        verseTimer = New Windows.Forms.Timer
         PopupVerses()
 
         tickTimer = New Windows.Forms.Timer
@@ -41,7 +41,7 @@ Public Class PopUpVerse
         Snd = sound
     End Sub
     ''' <summary>
-    ''' Sets timer2 from the current settings; the interval is computed only here.
+    ''' Sets verseTimer from the current settings; the interval is computed only here.
     ''' </summary>
     Public Sub PopupVerses()
 
@@ -53,14 +53,14 @@ Public Class PopUpVerse
                 If myPM.Calendar.DailyVerseUnit = "Hours" Then
                     ti = CInt(ti * 60)
                 End If
-                timer2.Interval = CInt(ti * 1000)
-                timer2.Start()
+                verseTimer.Interval = CInt(ti * 1000)
+                verseTimer.Start()
             Else
                 ' Other options are served by the per-second tick.
-                timer2.Stop()
+                verseTimer.Stop()
             End If
         Else
-            timer2.Stop()
+            verseTimer.Stop()
         End If
     End Sub
     ''' <summary>
@@ -96,7 +96,7 @@ Public Class PopUpVerse
     ''' Re-checks AutoRunDailyVerses so turning it off suppresses pop-ups even while the timer is
     ''' still running.
     ''' </summary>
-    Private Sub timer2_Tick(sender As Object, e As System.EventArgs) Handles timer2.Tick
+    Private Sub verseTimer_Tick(sender As Object, e As System.EventArgs) Handles verseTimer.Tick
         If myPM.Config.AutoRunDailyVerses Then
             Dim pop As New PMtimer("vod")
             pop.Show()
@@ -110,7 +110,7 @@ Public Class PopUpVerse
     ''' Runs every second; chapter and verse schedules are checked independently, so both can pop up
     ''' on one tick.
     ''' </summary>
-    Private Sub timer1_Tick(sender As Object, e As System.EventArgs) Handles tickTimer.Tick
+    Private Sub tickTimer_Tick(sender As Object, e As System.EventArgs) Handles tickTimer.Tick
         Dim tickTime As Date = Now
         'dailychapter
         If myPM.Config.AutoRunCad Then
