@@ -8,7 +8,7 @@ Public Class sysfailed
     ''' <summary>
     ''' Created if missing, and opened writable, whenever an instance is built.
     ''' </summary>
-    Dim m_loginkey As RegistryKey = Registry.CurrentUser.CreateSubKey("AppEvents\Schemes\Apps\Prayer Machine\PMFailed Alert\.Current")
+    Dim m_key As RegistryKey = Registry.CurrentUser.CreateSubKey("AppEvents\Schemes\Apps\Prayer Machine\PMFailed Alert\.Current")
     Public Property SoundPath() As String
         Get
             Return m_sndfile
@@ -20,10 +20,10 @@ Public Class sysfailed
 
     Public Property Key() As Microsoft.Win32.RegistryKey
         Get
-            Return m_loginkey
+            Return m_key
         End Get
         Set(ByVal value As Microsoft.Win32.RegistryKey)
-            m_loginkey = value
+            m_key = value
         End Set
     End Property
 End Class
