@@ -96,8 +96,7 @@ Public Class CalFunc
     ' Returns the day number for a specific date
     Function DayNum(ByVal sdate As Date) As Long
         Dim cad As New ChapterADay
-        Dim calday As Long = (DateDiff(DateInterval.Day, cad.StartDate, sdate)) + 1
-        Return calday
+        Return DateDiff(DateInterval.Day, cad.StartDate, sdate) + 1
     End Function
 
     Public Shared Sub WriteToFile(ByVal filename As String, ByVal txt As Object)

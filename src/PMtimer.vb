@@ -40,12 +40,10 @@ Public Class PMtimer
                 MyScripture = Me.randomVerse(1)
             Case "cad"
                 Dim cal As New CalFunc
-                Dim ran
                 If PrayerMachine.InSeriesToolStripMenuItem.Checked Then
                     MyScripture = cal.GetDailyChapter(Today)
                 Else
-                    ran = cal.loadRanDailyChapter
-                    MyScripture = cal.getRanDailyChapter(Today, ran)
+                    MyScripture = cal.getRanDailyChapter(Today, cal.loadRanDailyChapter)
                 End If
                 Me.Width = 515
                 Me.Height = 400

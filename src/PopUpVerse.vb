@@ -48,12 +48,12 @@ Public Class PopUpVerse
         If myPM.Config.AutoRunDailyVerses Then
             ' DailyVerseInterval is taken as minutes and turned into seconds; with 2 and unit
             ' "Hours", ti becomes 120, then 7200, and the interval 7,200,000 ms.
-            Dim ti As Integer = CInt(myPM.Calendar.DailyVerseInterval * 60)
+            Dim ti As Integer = myPM.Calendar.DailyVerseInterval * 60
             If myPM.Calendar.DailyVerseOption = 2 Then
                 If myPM.Calendar.DailyVerseUnit = "Hours" Then
-                    ti = CInt(ti * 60)
+                    ti = ti * 60
                 End If
-                verseTimer.Interval = CInt(ti * 1000)
+                verseTimer.Interval = ti * 1000
                 verseTimer.Start()
             Else
                 ' Other options are served by the per-second tick.

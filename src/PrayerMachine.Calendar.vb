@@ -140,7 +140,7 @@ Partial Public Class PrayerMachine
             Dim a As New CalFunc
             ' The random chapter plan goes to RanCAD.txt with an end date 364 days after the
             ' selected day.
-            Dim listnum = a.GetRanCAD("RanCAD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
+            a.GetRanCAD("RanCAD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
             MsgBox("Random daily chapters generate successfull", MsgBoxStyle.Information, "PM Calender")
         End If
     End Sub
@@ -378,7 +378,7 @@ Partial Public Class PrayerMachine
         Dim a As New CalFunc
         ' Writes the random verse plan to RanVOD.txt, covering up to 364 days after the
         ' selected day.
-        Dim listnum = a.GetRanCAD("RanVOD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
+        a.GetRanCAD("RanVOD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
     End Sub
 
 #End Region

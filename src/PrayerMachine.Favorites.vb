@@ -292,13 +292,11 @@ Partial Public Class PrayerMachine
     ''' state: 30 means the title form is open, 88 the verse form, and 1 closed.
     ''' </summary>
     Sub OpenPanel(ByVal xs As Integer)
-        Dim i As Integer
         Dim h As Integer
         Dim x As Double
         Dim t As Double
         If Not Panel4.Height = xs Then
-            i = xs
-            For h = 3 To i Step 3
+            For h = 3 To xs Step 3
                 Panel4.Height = h
                 x = Microsoft.VisualBasic.DateAndTime.Timer
                 t = x + 0.01
@@ -335,13 +333,11 @@ Partial Public Class PrayerMachine
     ''' OpenList(223) passes through 3, 18, ... 213 and ends at 223.
     ''' </summary>
     Sub OpenList(ByVal xs As Integer)
-        Dim i As Integer
         Dim h As Integer
         Dim x As Double
         Dim t As Double
         If Not ListVerses.Height = xs Then
-            i = xs
-            For h = 3 To i Step 15
+            For h = 3 To xs Step 15
                 ListVerses.Height = h
                 x = Microsoft.VisualBasic.DateAndTime.Timer
                 t = x + 0.005
@@ -390,10 +386,10 @@ Partial Public Class PrayerMachine
         Dim chosenVerse As New PMDBLib.BibleVerses
         If SelectedFavorite() Then
             chosenVerse = New PMDBLib.BibleVerses
-            chosenVerse.BookName = CStr(selbook.SelectedItem)
-            chosenVerse.Chapter = CInt(SelChapter.SelectedIndex)
-            chosenVerse.Verse = CInt(selVerse.SelectedIndex)
-            chosenVerse.toVerse = CInt(selVerse.SelectedIndex)
+            chosenVerse.BookName = selbook.SelectedItem
+            chosenVerse.Chapter = SelChapter.SelectedIndex
+            chosenVerse.Verse = selVerse.SelectedIndex
+            chosenVerse.toVerse = selVerse.SelectedIndex
             If LookUp.SelectedIndex = 2 Then
                 chosenVerse.Book = selbook.SelectedIndex + 40
             ElseIf LookUp.SelectedIndex = 1 Then

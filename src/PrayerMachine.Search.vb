@@ -21,7 +21,7 @@ Partial Public Class PrayerMachine
                         myVerse.Chapter = CInt(row.Item(2))
                         myVerse.Verse = CInt(row.Item(3))
                         myVerse.toVerse = CInt(row.Item(3))
-                        lblVerse.Text = myVerse.BookName & " " & CStr(myVerse.Chapter) & " V " & CStr(myVerse.Verse)
+                        lblVerse.Text = myVerse.BookName & " " & myVerse.Chapter & " V " & myVerse.Verse
 
                     End If
                 End If
@@ -53,7 +53,7 @@ Partial Public Class PrayerMachine
                         ' Setting SelectionFont on the emptied box before assigning SelectedText
                         ' makes the inserted verse take Arial Black 11.
                         RichTextBox2.SelectionFont = New System.Drawing.Font("Arial Black", 11, FontStyle.Regular)
-                        RichTextBox2.SelectedText = (CStr(CInt(row.Item(3))) & ": ") & row.Item(4)
+                        RichTextBox2.SelectedText = CInt(row.Item(3)) & ": " & row.Item(4)
                         ' Keeps the verse combo one step in line with inx for each matching row.
                         selVerse.SelectedIndex = selVerse.SelectedIndex + 1
                         bibleText(inx)
@@ -76,9 +76,9 @@ Partial Public Class PrayerMachine
             For Each row As DataRow In kjvDS.Tables("BibleTable").Rows()
                 If row(1) = selbook.SelectedItem And row(2) = SelChapter.SelectedIndex Then
                     If row(3) = inx Then
-                        lblVerse.Text = CStr(selbook.SelectedItem) & " " & CStr(CInt(SelChapter.SelectedItem)) & " V " & inx
+                        lblVerse.Text = selbook.SelectedItem & " " & CInt(SelChapter.SelectedItem) & " V " & inx
                         RichTextBox2.SelectionFont = New System.Drawing.Font("Arial Black", 11, FontStyle.Regular)
-                        RichTextBox2.SelectedText = (CStr(CInt(row.Item(3))) & ": ") & row.Item(4)
+                        RichTextBox2.SelectedText = CInt(row.Item(3)) & ": " & row.Item(4)
                         selVerse.SelectedIndex = selVerse.SelectedIndex - 1
                         bibleText(inx)
 
@@ -233,7 +233,7 @@ Partial Public Class PrayerMachine
                                 SearchCount = SearchCount + SearchEngine(row)
                             End If
                         Else
-                            If (ChapterList.SelectedIndex) = CInt(row.Item(0)) Then
+                            If ChapterList.SelectedIndex = CInt(row.Item(0)) Then
                                 SearchCount = SearchCount + SearchEngine(row)
                             End If
                         End If
@@ -328,7 +328,7 @@ Partial Public Class PrayerMachine
             ' case is ignored by lowering both sides.
             If MatchPhrase.Checked Then
                 If MatchCase.Checked Then
-                    If InStr((CStr(dr.Item(4))), TextBox1.Text) > 0 Then
+                    If InStr(CStr(dr.Item(4)), TextBox1.Text) > 0 Then
                         ListBox1.Items.Add(dr(0) & "-" & dr(1) & "-" & CInt(dr(2)) & "-" & CInt(dr(3)) & "-" & Mid(CStr(dr(4)), 1, 38) & "...")
                         ln = ln + 1
                     End If
@@ -384,7 +384,7 @@ Partial Public Class PrayerMachine
         st = Split(ListBox1.SelectedItem, "-")
         LookUp.SelectedIndex = 0
         Try
-            selbook.SelectedItem = (st(1))
+            selbook.SelectedItem = st(1)
             SelChapter.SelectedIndex = st(2)
             selVerse.SelectedIndex = st(3)
             bibleText(st(3))

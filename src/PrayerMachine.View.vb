@@ -107,9 +107,7 @@ Partial Public Class PrayerMachine
 
             bbl = calf.GetDailyChapter(Today)
         Else
-            Dim bb As Object
-            bb = calf.loadRanDailyChapter
-            bbl = calf.getRanDailyChapter(Today, bb)
+            bbl = calf.getRanDailyChapter(Today, calf.loadRanDailyChapter)
 
         End If
 

@@ -22,7 +22,6 @@ Public Class Timer1
         GC.KeepAlive(aTimer)
     End Sub
     Private Shared Sub OnTimedEvent(source As Object, e As ElapsedEventArgs)
-        Dim bok As PMbook = PrayerMachine.pmbox
-        bok.PMTextPad.SelectedText = "OOOOOO"
+        PrayerMachine.pmbox.PMTextPad.SelectedText = "OOOOOO"
     End Sub
 End Class
