@@ -277,51 +277,51 @@ Partial Public Class PrayerMachine
     ''' when it is off.
     ''' </summary>
     Public Function SearchEngine(ByVal dr As DataRow) As Integer
-        Dim ln As Integer = 0
-        Dim stmp(), s2() As String
-        Dim s As String
-        Dim s3, s4 As String
+        Dim listed As Integer = 0
+        Dim searchWords(), verseWords() As String
+        Dim verseText As String
+        Dim searchWord, verseWord As String
         Dim i, j As Integer
-        Dim e As Integer
-        stmp = Split(TextBox1.Text, " ")
-        e = 0
+        Dim found As Integer
+        searchWords = Split(TextBox1.Text, " ")
+        found = 0
 
         If wholeWord.Checked And MatchPhrase.Checked = False Then
 
             ' Only these five punctuation marks are removed, so "LORD," compares equal to "LORD"
             ' while other characters stay part of a word.
-            s = Replace(dr.Item(4), ",", "")
-            s = Replace(s, ":", "")
-            s = Replace(s, ".", "")
-            s = Replace(s, ";", "")
-            s = Replace(s, "?", "")
-            s2 = Split(s, " ")
-            ' e counts the search words that equal some verse word. Exit For counts each search
-            ' word at most once, and word order does not matter. For "love God" against "God is
-            ' love.", both words are found, e is 2 and the verse is listed.
-            For i = 0 To stmp.Length - 1
-                For j = 0 To s2.Length - 1
+            verseText = Replace(dr.Item(4), ",", "")
+            verseText = Replace(verseText, ":", "")
+            verseText = Replace(verseText, ".", "")
+            verseText = Replace(verseText, ";", "")
+            verseText = Replace(verseText, "?", "")
+            verseWords = Split(verseText, " ")
+            ' found counts the search words that equal some verse word. Exit For counts each
+            ' search word at most once, and word order does not matter. For "love God" against
+            ' "God is love.", both words are found, found is 2 and the verse is listed.
+            For i = 0 To searchWords.Length - 1
+                For j = 0 To verseWords.Length - 1
                     If MatchCase.Checked = True Then
-                        s3 = stmp(i)
-                        s4 = s2(j)
+                        searchWord = searchWords(i)
+                        verseWord = verseWords(j)
                     Else
-                        s3 = LCase(stmp(i))
-                        s4 = LCase(s2(j))
+                        searchWord = LCase(searchWords(i))
+                        verseWord = LCase(verseWords(j))
                     End If
-                    'Compare search word with verse words s2
+                    'Compare search word with verse words
 
-                    If s3 = s4 Then
-                        e = e + 1
+                    If searchWord = verseWord Then
+                        found = found + 1
                         Exit For
                     End If
                 Next
             Next
 
-            If e = stmp.Length Then
+            If found = searchWords.Length Then
                 ' ListBox1_SelectedIndexChanged splits this line on "-" and reads the name,
                 ' chapter and verse from fields 1 to 3.
                 ListBox1.Items.Add(dr(0) & "-" & dr(1) & "-" & CInt(dr(2)) & "-" & CInt(dr(3)) & "-" & Mid(CStr(dr(4)), 1, 38) & "...")
-                ln = ln + 1
+                listed = listed + 1
             End If
         Else
             ' The whole search text is one substring. InStr returns a 1-based position or 0, and
@@ -330,12 +330,12 @@ Partial Public Class PrayerMachine
                 If MatchCase.Checked Then
                     If InStr(CStr(dr.Item(4)), TextBox1.Text) > 0 Then
                         ListBox1.Items.Add(dr(0) & "-" & dr(1) & "-" & CInt(dr(2)) & "-" & CInt(dr(3)) & "-" & Mid(CStr(dr(4)), 1, 38) & "...")
-                        ln = ln + 1
+                        listed = listed + 1
                     End If
                 Else
                     If InStr(LCase(dr.Item(4)), LCase(TextBox1.Text)) > 0 Then
                         ListBox1.Items.Add(dr(0) & "-" & dr(1) & "-" & CInt(dr(2)) & "-" & CInt(dr(3)) & "-" & Mid(CStr(dr(4)), 1, 38) & "...")
-                        ln = ln + 1
+                        listed = listed + 1
                     End If
 
                 End If
@@ -344,30 +344,30 @@ Partial Public Class PrayerMachine
 
                 ' Each word counts if it appears anywhere in the verse, even inside a longer word,
                 ' so "love" matches "beloved". All words must be found.
-                For j = 0 To stmp.Length - 1          'Run string search through verse
+                For j = 0 To searchWords.Length - 1          'Run string search through verse
 
 
                     If MatchCase.Checked Then
-                        If InStr(CStr(dr.Item(4)), stmp(j)) > 0 Then
-                            e = e + 1
+                        If InStr(CStr(dr.Item(4)), searchWords(j)) > 0 Then
+                            found = found + 1
                         End If
 
                     Else
-                        If InStr(LCase(dr.Item(4)), LCase(stmp(j))) > 0 Then
-                            e = e + 1
+                        If InStr(LCase(dr.Item(4)), LCase(searchWords(j))) > 0 Then
+                            found = found + 1
                         End If
                     End If
 
                 Next j
 
-                If e = stmp.Length Then
+                If found = searchWords.Length Then
                     ListBox1.Items.Add(dr(0) & "-" & dr(1) & "-" & CInt(dr(2)) & "-" & CInt(dr(3)) & "-" & Mid(CStr(dr(4)), 1, 38) & "...")
-                    ln = ln + 1
+                    listed = listed + 1
                 End If
             End If
         End If
 
-        Return ln
+        Return listed
 
 
     End Function
