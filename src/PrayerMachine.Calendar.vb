@@ -108,8 +108,8 @@ Partial Public Class PrayerMachine
     Private Sub btnStartPoint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartPoint.Click
         ''''START PAD LOADER
 
-        Dim mgsResult As MsgBoxResult = MsgBox("Generate New Daily chapter, continue?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "PM Calendar")
-        If mgsResult = MsgBoxResult.Cancel Then
+        Dim msgResult As MsgBoxResult = MsgBox("Generate New Daily chapter, continue?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "PM Calendar")
+        If msgResult = MsgBoxResult.Cancel Then
             Exit Sub
         End If
         ' Comparing OLE automation dates rejects any day after today, so a plan can only start
@@ -137,10 +137,10 @@ Partial Public Class PrayerMachine
             End If
         Else
             myPM.Calendar.PADStartDate = MonthCalendar1.SelectionRange.Start
-            Dim a As New CalFunc
+            Dim calf As New CalFunc
             ' The random chapter plan goes to RanCAD.txt with an end date 364 days after the
             ' selected day.
-            a.GetRanCAD("RanCAD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
+            calf.GetRanCAD("RanCAD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
             MsgBox("Random daily chapters generate successfull", MsgBoxStyle.Information, "PM Calender")
         End If
     End Sub
@@ -151,23 +151,23 @@ Partial Public Class PrayerMachine
         ' Progress runs 10, then 60 after the chapter lookup; showVerse adds 20, 15 and 5, so
         ' the bar reaches 100 when the verse is shown.
         calProgress.Visible = True
-        Dim a As New CalFunc
-        Dim sdchater As New BibleVerses
+        Dim calf As New CalFunc
+        Dim dayChapter As New BibleVerses
         calProgress.Value = 10
         If InSeriesToolStripMenuItem.Checked Then
             ' In series mode the chapter comes from the saved start point; in random mode the
             ' day is looked up in the pregenerated random chapter list.
-            sdchater = a.GetDailyChapter(MonthCalendar1.SelectionRange.Start)
+            dayChapter = calf.GetDailyChapter(MonthCalendar1.SelectionRange.Start)
             calProgress.Value = 60
         Else
-            Dim ranList = a.loadRanDailyChapter()
-            sdchater = a.getRanDailyChapter(MonthCalendar1.SelectionRange.Start, ranList)
+            Dim ranList = calf.loadRanDailyChapter()
+            dayChapter = calf.getRanDailyChapter(MonthCalendar1.SelectionRange.Start, ranList)
             calProgress.Value = 60
         End If
 
         ' The button caption is the day's chapter, and btnGoChapter_Click looks the same
         ' chapter up again for the same date.
-        btnGoChapter.Text = sdchater.BookName & " " & sdchater.Chapter
+        btnGoChapter.Text = dayChapter.BookName & " " & dayChapter.Chapter
 
         showVerse(MonthCalendar1.SelectionRange.Start)
         calProgress.Visible = False
@@ -176,10 +176,10 @@ Partial Public Class PrayerMachine
     Sub showVerse(ByVal sdate As Date)
 
         '''''''''VERSES'''''''''''
-        Dim a As New CalFunc
+        Dim calf As New CalFunc
         ' The random verse list is loaded on every call, so a regenerated RanVOD.txt is picked
         ' up the next time a date is selected.
-        Dim ranList = a.loadRanDailyVerse()
+        Dim ranList = calf.loadRanDailyVerse()
         calProgress.Value += 20
 
 
@@ -188,7 +188,7 @@ Partial Public Class PrayerMachine
         cadlist.Visible = False
         CalTextBox.Visible = True
         CalTextBox.Clear()
-        Dim vod As BibleVerses = a.getRanDailyVerse(sdate, ranList)
+        Dim vod As BibleVerses = calf.getRanDailyVerse(sdate, ranList)
         calProgress.Value += 15
         ' Each block sets SelectionFont and SelectionColor before assigning SelectedText, so
         ' the style applies to the text inserted at the caret. Changing the order would give
@@ -229,14 +229,14 @@ Partial Public Class PrayerMachine
         ' Swaps the calendar area from the verse text to the list.
         cadlist.Visible = True
         CalTextBox.Visible = False
-        Dim a As New CalFunc
+        Dim calf As New CalFunc
         If InSeriesToolStripMenuItem.Checked Then
             ' In series mode GetCAD fills the list from the saved start point and the selected
             ' date; CalListMode is not changed on this path.
-            a.GetCAD(MonthCalendar1.SelectionRange.Start)
+            calf.GetCAD(MonthCalendar1.SelectionRange.Start)
         Else
-            Dim list = a.loadRanDailyChapter
-            a.listRanDailyChapter(MonthCalendar1.SelectionRange.Start, list)
+            Dim list = calf.loadRanDailyChapter
+            calf.listRanDailyChapter(MonthCalendar1.SelectionRange.Start, list)
             ' Marks the list as random chapters so that a click reads book and chapter from
             ' rows 1 and 2 of the random chapter array.
             CalListMode = "rndchapter"
@@ -252,14 +252,14 @@ Partial Public Class PrayerMachine
     End Sub
 
     Sub goChapter(ByVal sdate As DateTime)
-        Dim a As New CalFunc
+        Dim calf As New CalFunc
         Dim vod As BibleVerses
         ' Uses the same series-or-random choice as the calendar click, so this shows the same
         ' chapter as the button caption for that date.
         If InSeriesToolStripMenuItem.Checked Then
-            vod = a.GetDailyChapter(sdate)
+            vod = calf.GetDailyChapter(sdate)
         Else
-            vod = a.getRanDailyChapter(sdate, a.loadRanDailyChapter)
+            vod = calf.getRanDailyChapter(sdate, calf.loadRanDailyChapter)
         End If
         Try
             ' A failed display, for example when there is nothing to select, is reported as a
@@ -279,13 +279,12 @@ Partial Public Class PrayerMachine
         If cadlist.SelectedIndex > 0 Then
             PMUserMode(1)
 
-            Dim a As New CalFunc
-            Dim selarr As String = cadlist.SelectedItem
+            Dim calf As New CalFunc
             ' An item is split on ": " and then on " = ", and "Day #" is stripped; for example
             ' "Day #12 = ...: Genesis - 3" gives day 12 and the tail "Genesis - 3".
-            Dim spit() As String = Split(selarr, ": ")
-            Dim ana() As String = Split(spit(0), " = ")
-            Dim daynum As Integer = Replace(ana(0), "Day #", "")
+            Dim itemParts() As String = Split(cadlist.SelectedItem, ": ")
+            Dim dayParts() As String = Split(itemParts(0), " = ")
+            Dim daynum As Integer = Replace(dayParts(0), "Day #", "")
             ' The lookup combo is reset to its first entry before the book, chapter and verse
             ' are set.
             LookUp.SelectedIndex = 0
@@ -293,27 +292,27 @@ Partial Public Class PrayerMachine
                 Case "verse"
                     ' The random arrays are indexed by field and then day: row 1 holds the
                     ' book name, row 2 the chapter index and row 3 the verse index.
-                    Dim list = a.loadRanDailyVerse()
+                    Dim list = calf.loadRanDailyVerse()
                     selbook.SelectedItem = list(1, daynum)
                     SelChapter.SelectedIndex = list(2, daynum)
                     selVerse.SelectedIndex = list(3, daynum)
 
 
                 Case "rndchapter"
-                    Dim list = a.loadRanDailyChapter()
+                    Dim list = calf.loadRanDailyChapter()
                     selbook.SelectedItem = list(1, daynum)
                     SelChapter.SelectedIndex = list(2, daynum)
                     ' A random chapter is opened at verse index 1.
                     selVerse.SelectedIndex = 1  'Default Verse = 1
 
-                    list = a.loadRanDailyChapter()
+                    list = calf.loadRanDailyChapter()
 
                 Case "srlchapter"
                     ' Serial items carry the book and chapter after the colon, separated by "
                     ' - ", so "Genesis - 3" opens Genesis at chapter index 3.
-                    Dim sgchap() As String = Split(spit(1), " - ")
-                    selbook.SelectedItem = sgchap(0)
-                    SelChapter.SelectedIndex = sgchap(1)
+                    Dim bookChapter() As String = Split(itemParts(1), " - ")
+                    selbook.SelectedItem = bookChapter(0)
+                    SelChapter.SelectedIndex = bookChapter(1)
                     selVerse.SelectedIndex = 1
             End Select
 
@@ -360,8 +359,8 @@ Partial Public Class PrayerMachine
 
 #Region "btn - Random verses - create btn"
     Private Sub btnCreateRanVerses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateRanVerses.Click
-        Dim mgsResult As MsgBoxResult = MsgBox("Generate New Daily verses, continue?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "PM Calendar")
-        If mgsResult = MsgBoxResult.Cancel Then
+        Dim msgResult As MsgBoxResult = MsgBox("Generate New Daily verses, continue?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "PM Calendar")
+        If msgResult = MsgBoxResult.Cancel Then
             Exit Sub
         End If
         ' The same not-after-today check as the chapter generator.
@@ -375,10 +374,10 @@ Partial Public Class PrayerMachine
         ' moves the start date the chapter plan uses.
         myPM.Calendar.PADStartDate = MonthCalendar1.SelectionRange.Start
 
-        Dim a As New CalFunc
+        Dim calf As New CalFunc
         ' Writes the random verse plan to RanVOD.txt, covering up to 364 days after the
         ' selected day.
-        a.GetRanCAD("RanVOD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
+        calf.GetRanCAD("RanVOD.txt", DateAdd(DateInterval.Day, 364, MonthCalendar1.SelectionRange.Start))
     End Sub
 
 #End Region
@@ -391,11 +390,11 @@ Partial Public Class PrayerMachine
         CalListMode = "verse"
         cadlist.Visible = True
         CalTextBox.Visible = False
-        Dim a As New CalFunc
-        Dim list = a.loadRanDailyVerse()
+        Dim calf As New CalFunc
+        Dim list = calf.loadRanDailyVerse()
         ' The verse array is listed with the chapter-listing routine, passing the verse list
         ' in place of a chapter list.
-        a.listRanDailyChapter(MonthCalendar1.SelectionRange.Start, list)
+        calf.listRanDailyChapter(MonthCalendar1.SelectionRange.Start, list)
     End Sub
 
 #End Region
@@ -404,11 +403,11 @@ Partial Public Class PrayerMachine
     Private Sub btnGoVerse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGoVerse.Click
         PlaySound(Sound.RegKey.Beep.SoundPath)
         PMUserMode(1)
-        Dim a As New CalFunc
-        Dim rverse = a.loadRanDailyVerse()
+        Dim calf As New CalFunc
+        Dim rverse = calf.loadRanDailyVerse()
         ' DayNum turns the selected date into the column index used in the random verse array,
         ' the same index that cadlist items carry as "Day #".
-        Dim daynum As Long = a.DayNum(MonthCalendar1.SelectionRange.Start)
+        Dim daynum As Long = calf.DayNum(MonthCalendar1.SelectionRange.Start)
         LookUp.SelectedIndex = 0
         selbook.SelectedItem = rverse(1, daynum)
         SelChapter.SelectedIndex = rverse(2, daynum)
