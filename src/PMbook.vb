@@ -24,7 +24,7 @@ Public Class PMbook
     ''' Sets the command buttons for the empty pad before the user can click anything.
     ''' </summary>
     Private Sub PMbook_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
-        init()
+        UpdateCommands()
      End Sub
     ''' <summary>
     ''' Sets every command's Enabled state from the pad's current state, and sets it on every copy
@@ -32,7 +32,7 @@ Public Class PMbook
     ''' load, on every selection change, and after Undo and Redo, because those calls change CanUndo
     ''' and CanRedo without always moving the selection.
     ''' </summary>
-    Sub init()
+    Sub UpdateCommands()
         If PMTextPad.CanUndo = True Then
             UndoToolStripMenuItem.Enabled = True
             UndoToolStripMenuItem1.Enabled = True
@@ -178,7 +178,7 @@ Public Class PMbook
     ''' selection moves.
     ''' </summary>
     Private Sub PMTextPad_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PMTextPad.SelectionChanged
-        init()
+        UpdateCommands()
      End Sub
 
     ''' <summary>
@@ -274,7 +274,7 @@ Public Class PMbook
     Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click, UndoToolStripMenuItem1.Click
 
         PMTextPad.Undo()
-        init()
+        UpdateCommands()
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click, CutToolStripButton.Click, CutToolStripMenuItem1.Click
@@ -428,7 +428,7 @@ Public Class PMbook
     ''' </summary>
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click, RedoToolStripMenuItem1.Click
         PMTextPad.Redo()
-        init()
+        UpdateCommands()
     End Sub
 
     ''' <summary>
