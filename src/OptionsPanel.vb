@@ -18,7 +18,7 @@ Public Class OptionsPanel
         SelWeekly.MinDate = Today
         SelWeekly.MaxDate = DateAdd(DateInterval.Day, 7, Today)
 
-        dailyChapterOption(mypm.Calendar.DailyChapterOption)
+        dailyChapterOption(myPM.Calendar.DailyChapterOption)
         dailyVerseOption(myPM.Calendar.DailyVerseOption)
 
         ' The list holds 1 to 60 at indexes 0 to 59, so a stored interval of 15 selects index 14;
