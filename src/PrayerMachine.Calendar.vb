@@ -17,12 +17,6 @@ Imports Microsoft.Win32
 Partial Public Class PrayerMachine
     Inherits System.Windows.Forms.Form
 
-#Region "Vars"
-#End Region
-
-#Region "Controls"
-#End Region
-
 #Region "Menu Links"
     Private Sub VersesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VersesToolStripMenuItem.Click
         ' The three favourites handlers switch to tab 1 and pick an entry in SelMyFavs by
