@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 7: the calendar's chapters in series from a chosen start.
+''' The calendar's chapters in series from a chosen start.
 ''' </summary>
 Public Class SeriesTests
     Private Sub StartSeries(ByVal book As String, ByVal chapter As Integer, ByVal range As Integer)
@@ -66,7 +66,7 @@ Public Class SeriesTests
 End Class
 
 ''' <summary>
-''' Job 8: the random chapter and verse plans.
+''' The random chapter and verse plans.
 ''' </summary>
 Public Class RandomTests
     Private Shared Function Plan(ByVal file As String) As String()()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 10: the chapter view saved as RTF in Documents, a file opened into it, copy, select all and print.
+''' The chapter view saved as RTF in Documents, a file opened into it, copy, select all and print.
 ''' </summary>
 Public Class ChapterFileTests
     Public Sub TheChapterIsSavedAndAFileOpensIntoTheView()

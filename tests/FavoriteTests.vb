@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 6: favourite titles under Prayers, Psalms and Verses, and their verses.
+''' Favourite titles under Prayers, Psalms and Verses, and their verses.
 ''' </summary>
 Public Class FavoriteTests
     Private Function Titles(ByVal category As String) As String()

@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 13: help pages, About, Software Registration, Buy, the tray menu and closing to the tray.
+''' Help pages, About, Software Registration, Buy, the tray menu and closing to the tray.
 ''' </summary>
 Public Class HelpTests
     Private Shared Function Open(Of T As Form)() As Boolean

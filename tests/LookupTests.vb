@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Jobs 2 to 4: looking up a passage, stepping through it, and the verse of the day panel.
+''' Looking up a passage, stepping through it, and the verse of the day panel.
 ''' </summary>
 Public Class LookupTests
     Public Sub ViewShowsTheChapterWithTheVerseMarkedAndSavesTheChoice()

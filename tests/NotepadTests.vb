@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 9: the notepad (PMbook), filled from the views, with its files, edits, search and formats.
+''' The notepad (PMbook), filled from the views, with its files, edits, search and formats.
 ''' </summary>
 Public Class NotepadTests
     Private ReadOnly Property Pad As RichTextBox

@@ -2,7 +2,7 @@ Imports PrayerMachine
 Imports PrayerMachine.PrayerMachineLibrary
 
 ''' <summary>
-''' Job 11: the options dialog loads and saves the schedules, the start-up tab, auto start and sound.
+''' The options dialog loads and saves the schedules, the start-up tab, auto start and sound.
 ''' </summary>
 Public Class OptionsTests
     Private Shared Function Options(ByVal use As Action(Of OptionsPanel)) As Dialogs

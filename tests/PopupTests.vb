@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 12: the pop-up scriptures, their schedule, and what they hand to the main window.
+''' The pop-up scriptures, their schedule, and what they hand to the main window.
 ''' </summary>
 Public Class PopupTests
     Public Sub TheScheduleShowsAVersePage()

@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 5: the search tab, its categories and options, its results, and searching a selection.
+''' The search tab, its categories and options, its results, and searching a selection.
 ''' </summary>
 Public Class SearchTests
     Private Function Search(ByVal text As String, Optional ByVal category As Integer = 0, Optional ByVal book As Integer = 0,

@@ -1,7 +1,7 @@
 Imports PrayerMachine
 
 ''' <summary>
-''' Job 1: the first start writes the defaults, runs the demo and opens on the day's verse and chapter.
+''' The first start writes the defaults, runs the demo and opens on the day's verse and chapter.
 ''' </summary>
 Public Class StartTests
     Public Sub FirstStartWritesDefaultsAndOpensOnTheDaysVerseAndChapter()
