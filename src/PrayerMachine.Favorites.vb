@@ -287,9 +287,10 @@ Partial Public Class PrayerMachine
 
     ''' <summary>
     ''' Animates Panel4 open in 3-pixel steps, spinning on Timer (seconds since midnight) for about
-    ''' 10 ms per step, or until Timer goes back to 0 at midnight, then sets the exact height. OpenPanel(88) passes through 3, 6, ... 87 and
-    ''' ends at 88. Nothing happens if the panel already has that height. Panel heights act as
-    ''' state: 30 means the title form is open, 88 the verse form, and 1 closed.
+    ''' 10 ms per step, or until Timer goes back to 0 at midnight, then sets the exact height.
+    ''' OpenPanel(88) passes through 3, 6, ... 87 and ends at 88. Nothing happens if the panel
+    ''' already has that height. Panel heights act as state: 30 means the title form is open, 88 the
+    ''' verse form, and 1 closed.
     ''' </summary>
     Sub OpenPanel(ByVal xs As Integer)
         Dim h As Integer
