@@ -70,6 +70,7 @@ Partial Public Class PrayerMachine
 
         Dim split = Strings.Split(str, " ")
         a = 0
+        LookUp.SelectedIndex = 0
         ' A leading number belongs to the book name. In "1 John 3 5" the book becomes "1 John"
         ' and a moves to 1; in "Genesis 2 4" the book is just "Genesis" and a stays 0.
         ' The labels show the book name in capitals, so it is found regardless of case.

@@ -100,5 +100,14 @@ Public Class LookupTests
         Window.btnViewChapter.PerformClick()
         Assert.Equal({"1 John", "4"}, {Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
         Assert.StartsWith("1: Beloved, believe not every spirit", Window.RichTextBox1.Text)
+        Window.LookUp.SelectedIndex = 2
+        Window.ShowChapter(New PMDBLib.BibleVerses With {.BookName = "Psalms", .Chapter = 68, .toVerse = 35})
+        Window.btnPanelview.PerformClick()
+        Using d As New Dialogs(DialogResult.OK)
+            Window.btnViewChapter.PerformClick()
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal({"All Books", "Psalms", "68"}, {Window.LookUp.SelectedItem, Window.selbook.SelectedItem, Window.SelChapter.SelectedItem})
+        Assert.StartsWith("1: Let God arise", Window.RichTextBox1.Text)
     End Sub
 End Class
